@@ -1,0 +1,188 @@
+Partial Class frmSphoneDir
+#Region "Windows Form Designer generated code "
+	'Form overrides dispose to clean up the component list.
+	Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmSphoneDir))
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
+        Me.cmdBrowseSphone = New System.Windows.Forms.Button()
+        Me.lstFiles = New System.Windows.Forms.ListBox()
+        Me.txtSphonePath = New System.Windows.Forms.TextBox()
+        Me.cmdUp = New System.Windows.Forms.Button()
+        Me.Command1 = New System.Windows.Forms.Button()
+        Me.TalleraCETPx1 = New AxSymeNo.AxTalleraCETPx()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.List1 = New System.Windows.Forms.ListView()
+        Me.ImageList1 = New System.Windows.Forms.ImageList(components)
+        CType(Me.TalleraCETPx1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'cmdBrowseSphone
+        '
+        Me.cmdBrowseSphone.BackColor = System.Drawing.Color.AliceBlue
+        Me.cmdBrowseSphone.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdBrowseSphone.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdBrowseSphone.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdBrowseSphone.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdBrowseSphone.Image = CType(resources.GetObject("cmdBrowseSphone.Image"), System.Drawing.Image)
+        Me.cmdBrowseSphone.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdBrowseSphone.Location = New System.Drawing.Point(80, 16)
+        Me.cmdBrowseSphone.Name = "cmdBrowseSphone"
+        Me.cmdBrowseSphone.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdBrowseSphone.Size = New System.Drawing.Size(144, 40)
+        Me.cmdBrowseSphone.TabIndex = 4
+        Me.cmdBrowseSphone.Text = "Initialize Connection"
+        Me.cmdBrowseSphone.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lstFiles
+        '
+        Me.lstFiles.BackColor = System.Drawing.SystemColors.Window
+        Me.lstFiles.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lstFiles.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lstFiles.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.lstFiles.ItemHeight = 14
+        Me.lstFiles.Location = New System.Drawing.Point(504, 48)
+        Me.lstFiles.Name = "lstFiles"
+        Me.lstFiles.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.lstFiles.Size = New System.Drawing.Size(16, 270)
+        Me.lstFiles.Sorted = True
+        Me.lstFiles.TabIndex = 3
+        '
+        'txtSphonePath
+        '
+        Me.txtSphonePath.AcceptsReturn = True
+        Me.txtSphonePath.AutoSize = False
+        Me.txtSphonePath.BackColor = System.Drawing.Color.Lavender
+        Me.txtSphonePath.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.txtSphonePath.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtSphonePath.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtSphonePath.Location = New System.Drawing.Point(16, 344)
+        Me.txtSphonePath.MaxLength = 0
+        Me.txtSphonePath.Name = "txtSphonePath"
+        Me.txtSphonePath.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.txtSphonePath.Size = New System.Drawing.Size(384, 25)
+        Me.txtSphonePath.TabIndex = 2
+        Me.txtSphonePath.Text = ""
+        '
+        'cmdUp
+        '
+        Me.cmdUp.BackColor = System.Drawing.Color.AliceBlue
+        Me.cmdUp.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdUp.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdUp.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdUp.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdUp.Image = CType(resources.GetObject("cmdUp.Image"), System.Drawing.Image)
+        Me.cmdUp.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdUp.Location = New System.Drawing.Point(240, 16)
+        Me.cmdUp.Name = "cmdUp"
+        Me.cmdUp.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdUp.Size = New System.Drawing.Size(64, 40)
+        Me.cmdUp.TabIndex = 1
+        Me.cmdUp.Text = "Up"
+        Me.cmdUp.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Command1
+        '
+        Me.Command1.BackColor = System.Drawing.Color.AliceBlue
+        Me.Command1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Command1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Command1.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Command1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command1.Image = CType(resources.GetObject("Command1.Image"), System.Drawing.Image)
+        Me.Command1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Command1.Location = New System.Drawing.Point(160, 408)
+        Me.Command1.Name = "Command1"
+        Me.Command1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Command1.Size = New System.Drawing.Size(144, 40)
+        Me.Command1.TabIndex = 0
+        Me.Command1.Text = "Save And Close"
+        Me.Command1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TalleraCETPx1
+        '
+        Me.TalleraCETPx1.Enabled = True
+        Me.TalleraCETPx1.Location = New System.Drawing.Point(352, 16)
+        Me.TalleraCETPx1.Name = "TalleraCETPx1"
+        Me.TalleraCETPx1.OcxState = CType(resources.GetObject("TalleraCETPx1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.TalleraCETPx1.TabIndex = 7
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.List1)
+        Me.GroupBox1.Controls.Add(Me.txtSphonePath)
+        Me.GroupBox1.Controls.Add(Me.cmdUp)
+        Me.GroupBox1.Controls.Add(Me.cmdBrowseSphone)
+        Me.GroupBox1.Location = New System.Drawing.Point(24, 16)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(416, 384)
+        Me.GroupBox1.TabIndex = 8
+        Me.GroupBox1.TabStop = False
+        '
+        'List1
+        '
+        Me.List1.AllowColumnReorder = True
+        Me.List1.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.List1.Location = New System.Drawing.Point(16, 64)
+        Me.List1.MultiSelect = False
+        Me.List1.Name = "List1"
+        Me.List1.Size = New System.Drawing.Size(384, 264)
+        Me.List1.SmallImageList = Me.ImageList1
+        Me.List1.Sorting = System.Windows.Forms.SortOrder.Ascending
+        Me.List1.TabIndex = 68
+        Me.List1.TabStop = False
+        Me.List1.View = System.Windows.Forms.View.Details
+        '
+        'ImageList1
+        '
+        Me.ImageList1.ImageSize = New System.Drawing.Size(16, 16)
+        Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'frmSphoneDir
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.ClientSize = New System.Drawing.Size(464, 454)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.Command1)
+        Me.Controls.Add(Me.TalleraCETPx1)
+        Me.Controls.Add(Me.lstFiles)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Location = New System.Drawing.Point(4, 30)
+        Me.Name = "frmSphoneDir"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Text = "Mobile Device Directory"
+        Me.TopMost = True
+        CType(Me.TalleraCETPx1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+#End Region
+	
+	Public WithEvents cmdBrowseSphone As System.Windows.Forms.Button
+	Public WithEvents lstFiles As System.Windows.Forms.ListBox
+	Public WithEvents txtSphonePath As System.Windows.Forms.TextBox
+	Public WithEvents cmdUp As System.Windows.Forms.Button
+	Public WithEvents Command1 As System.Windows.Forms.Button
+	Public WithEvents TalleraCETPx1 As AxSymeNo.AxTalleraCETPx
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents List1 As System.Windows.Forms.ListView
+    Public ToolTip1 As System.Windows.Forms.ToolTip
+End Class

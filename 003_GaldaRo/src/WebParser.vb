@@ -1,0 +1,261 @@
+Imports System.IO
+Imports System.Threading
+Imports System.Text.RegularExpressions
+
+''' <summary>
+''' Runs one regular expression over TextToParse on a worker thread and raises MatchFound once per
+''' match.
+''' </summary>
+Public Class WebParser
+
+    Public Event MatchFound(ByVal sItems() As String)
+    ''' <summary>
+    ''' These events are Shared, so handlers hear every instance's parses and cannot tell which
+    ''' instance raised them.
+    ''' </summary>
+    Public Shared Event ParseStarted()
+    Public Shared Event ParseFinshed()
+    Private m_NumberFound As Integer 
+    Private m_TextToParse As String 
+    Private m_CurrentExpression As String
+    Private m_NumberOfGroups As Integer
+    Private m_Abort As Boolean 
+    Private ClientThread As Thread
+    Private m_ThreadName As String
+    Public m_MyPath   As String 
+    Public m_UrlPath_ 
+
+    'Expressions
+    Private Const HTMLEXP As String = "<[^>]*>"
+    ''' <summary>
+    ''' Group 1 is the href target and group 2 the link text; link text holding a '&gt;' never
+    ''' matches.
+    ''' </summary>
+    Private Const LinksEXP As String = "<a[^>]*?href\s*=\s*[""' ]?([^'"">]+?)[ '""]?>([^>]*)</A>"
+    Private Const MailsEXP As String = "<a[^>]*?href\s*=\s*[""' ]?(mailto:[^'"">]+?)[ '""]?>([^>]*)</A>"
+    Private Const ImageEXP As String = "<img[^>]*?src\s*=\s*[""' ]?([^'"">]+?)[ '""]?>"
+
+
+    <System.ComponentModel.DefaultValueAttribute(GetType(String), "ParseThread")> Public Property ThreadName() As String
+        Get
+            Return m_ThreadName
+        End Get
+        Set(ByVal Value As String)
+            m_ThreadName = Value
+        End Set
+    End Property
+
+    <System.ComponentModel.DefaultValueAttribute(GetType(String), "")> Public Property TextToParse() As String
+        Get
+            Return m_TextToParse
+        End Get
+        Set(ByVal Value As String)
+            m_TextToParse = Value
+        End Set
+    End Property
+
+    <System.ComponentModel.DefaultValueAttribute(GetType(Integer), "0")> Public ReadOnly Property NumberFound() As Integer
+        Get
+            Return m_NumberFound
+        End Get
+    End Property
+
+
+    <System.ComponentModel.DefaultValueAttribute(GetType(Boolean), "False")> Public Property Abort() As Boolean
+        Get
+            Return m_Abort
+        End Get
+        Set(ByVal Value As Boolean)
+            m_Abort = Value
+        End Set
+    End Property
+
+
+    Public Sub ParseHTML()
+        m_NumberFound = 0
+        m_Abort = False
+        m_CurrentExpression = HTMLEXP
+        m_NumberOfGroups = 1
+
+        StartThread()
+
+    End Sub
+
+
+    Public Sub ParseLinks()
+        m_NumberFound = 0
+        m_Abort = False
+        m_CurrentExpression = LinksEXP
+        m_NumberOfGroups = 2
+
+        StartThread()
+
+    End Sub
+
+
+    Public Sub ParseLinksAfter(ByVal FilePath As String, ByVal URLName As String)
+        m_NumberFound = 0
+        m_Abort = False
+        m_CurrentExpression = LinksEXP
+        m_NumberOfGroups = 2
+        m_MyPath = FilePath
+        m_UrlPath_ = URLName
+        StartChangeLinksThread()
+    End Sub
+
+    Public Sub ParseEmails()
+        m_NumberFound = 0
+        m_Abort = False
+        m_CurrentExpression = MailsEXP
+        m_NumberOfGroups = 2
+
+        StartThread()
+    End Sub
+
+
+    Public Sub ParseImages()
+        m_NumberFound = 0
+        m_Abort = False
+        m_CurrentExpression = ImageEXP
+        m_NumberOfGroups = 1
+
+        StartThread()
+    End Sub
+
+
+    Public Sub ParseCustom(ByVal sRegEXP As String, ByVal NumOfGroups As Integer)
+        m_NumberFound = 0
+        m_Abort = False
+        m_CurrentExpression = sRegEXP
+        ' The array bound is an upper index, so NumOfGroups 3 gives sItems(0 To 2).
+        m_NumberOfGroups = NumOfGroups - 1
+
+        StartThread()
+    End Sub
+
+
+    Private Sub StartThread()
+        ClientThread = New Thread(AddressOf DoParse)
+        ClientThread.Name = m_ThreadName
+        ClientThread.Start()
+        ' Join blocks the caller until the parse ends, so events fire on the worker thread;
+        ' Windows Forms handlers must marshal to the UI thread.
+        ClientThread.Join()
+    End Sub
+
+
+    Private Sub StartChangeLinksThread()
+        ClientThread = New Thread(AddressOf DoParseAfter)
+        ClientThread.Name = m_ThreadName
+        ClientThread.Start()
+        ClientThread.Join()
+    End Sub
+
+
+    Private Sub DoParse()
+
+        Dim RegularExpressionObj As Regex
+        Dim SearchMatch As Match
+        Dim iIndex As Integer
+
+        RaiseEvent ParseStarted()
+
+        RegularExpressionObj = New Regex(m_CurrentExpression, RegexOptions.IgnoreCase)
+
+        SearchMatch = RegularExpressionObj.Match(m_TextToParse)
+
+        Dim sItems(m_NumberOfGroups) As String
+
+        While SearchMatch.Success
+
+            ' Checked before each match, so an Abort set from a MatchFound handler stops the loop
+            ' before the next match.
+            If m_Abort Then Exit While
+            m_NumberFound += 1
+
+            ' Only group 1 is copied, so handlers should read sItems(1).
+            For iIndex = 1 To 1
+                sItems(iIndex) = SearchMatch.Groups(iIndex).ToString
+            Next
+
+            ' The same array is passed for every match, so a handler that keeps the reference sees
+            ' it overwritten.
+            RaiseEvent MatchFound(sItems)
+
+            SearchMatch = SearchMatch.NextMatch
+        End While
+
+        RaiseEvent ParseFinshed()
+
+        m_TextToParse = 1
+    End Sub
+
+
+    Private Sub DoParseAfter()
+
+        Dim RegularExpressionObj As Regex
+        Dim SearchMatch As Match
+        Dim iIndex As Integer
+
+        RaiseEvent ParseStarted()
+
+        RegularExpressionObj = New Regex(m_CurrentExpression, RegexOptions.IgnoreCase)
+
+        SearchMatch = RegularExpressionObj.Match(m_TextToParse)
+
+        Dim sItems(m_NumberOfGroups) As String
+
+        While SearchMatch.Success
+
+            If m_Abort Then Exit While
+            m_NumberFound += 1
+
+            For iIndex = 1 To 1
+                sItems(iIndex) = SearchMatch.Groups(iIndex).ToString
+                Try
+                    ' Each link rereads and rewrites the whole file; a failure on one link is
+                    ' swallowed so the rest are still processed.
+                    WriteStringToFile(m_MyPath, sItems(iIndex))
+                Catch ex As Exception
+                End Try
+            Next
+
+            SearchMatch = SearchMatch.NextMatch
+        End While
+
+        RaiseEvent ParseFinshed()
+
+        m_TextToParse = 1
+    End Sub
+
+    Private Sub WriteStringToFile(ByVal strFilePath As String, ByVal strStringToFind As String)
+        Dim ReadFile As StreamReader = File.OpenText(strFilePath)
+        Dim strContents As String = ReadFile.ReadToEnd
+        ReadFile.Close()
+        Dim sNewStringBuildFromURL As String = MakeSafeFilename(strStringToFind)
+        Dim Ret_VALUE  As String = sNewStringBuildFromURL.Replace(strStringToFind, sNewStringBuildFromURL)
+        If InStr(Ret_VALUE , m_UrlPath_) <= 0 Then
+            If Ret_VALUE  <> "" Then
+                ' Replace changes every occurrence of the link text in the file, not just this
+                ' href.
+                strContents = strContents.Replace(strStringToFind, m_UrlPath_ & Ret_VALUE  & ".htm")
+            End If
+        Else
+            strContents = strContents.Replace(strStringToFind, Ret_VALUE  + ".htm")
+        End If
+
+        ' Write file
+        Dim WriteFile As StreamWriter = File.CreateText(strFilePath)
+        WriteFile.Write(strContents)
+        WriteFile.Close()
+    End Sub
+
+
+    Private Function MakeSafeFilename(ByVal strAny As String) As String
+        strAny = Regex.Replace(strAny, "^http://", "", RegexOptions.IgnoreCase)
+        strAny = Regex.Replace(strAny, "/$", "")
+        Dim Ret_VALUE  As String = Regex.Replace(strAny, "[\/\\\:\*\?\""\<\>\|]", "_")
+        Return Ret_VALUE 
+    End Function
+
+End Class
