@@ -6,7 +6,7 @@ namespace AxSymeNo {
     [System.ComponentModel.DesignTimeVisibleAttribute(true)]
     [System.Windows.Forms.AxHost.ClsidAttribute("{af0188d2-c98b-41de-833f-b6d2b88c4ae9}")]
     [System.ComponentModel.DefaultEventAttribute("CopyInfo")]
-    public class AxTalleraCETPx : System.Windows.Forms.AxHost {
+    public class AxTalleraCETPx : Stubs.AxHost {
         
         /// <summary>
         /// Stays null until AttachInterfaces succeeds; every public method checks it first and
@@ -22,13 +22,13 @@ namespace AxSymeNo {
         /// <summary>
         /// Stays null if CreateSink fails; DetachSink relies on its catch block to cope with that.
         /// </summary>
-        private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
+        private Stubs.AxHost.ConnectionPointCookie cookie;
         
         public AxTalleraCETPx() : 
                 base("af0188d2-c98b-41de-833f-b6d2b88c4ae9") {
             // Registers AboutBox with AxHost so the designer's About command can reach it; calling
             // it before the control is attached throws.
-            this.SetAboutBoxDelegate(new System.Windows.Forms.AxHost.AboutBoxDelegate(this.AboutBox));
+            this.SetAboutBoxDelegate(new Stubs.AxHost.AboutBoxDelegate(this.AboutBox));
         }
         
         public event _DTalleraCETPxEvents_ConnectionEventAltEventHandler ConnectionEventAlt;
@@ -768,7 +768,7 @@ namespace AxSymeNo {
                 // The cookie connects the sink to the control's event interface; if this throws,
                 // the exception is swallowed, so no events reach any handler and nothing reports
                 // the failure.
-                this.cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(SymeNo._DTalleraCETPxEvents));
+                this.cookie = new Stubs.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(SymeNo._DTalleraCETPxEvents));
             }
             catch (System.Exception ) {
             }

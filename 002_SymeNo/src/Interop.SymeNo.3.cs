@@ -129,31 +129,24 @@ namespace SymeNo
     }
 
     /// <summary>
-    /// TypeLibTypeAttribute 16 is the hidden flag, keeping these helper delegates out of browsers.
-    /// ComVisible(false) keeps them off the COM side, since only the managed event wrappers use
-    /// them.
+    /// ComVisible(false) keeps these helper delegates off the COM side, since only the managed
+    /// event wrappers use them.
     /// </summary>
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_CopyInfoEventHandler(int fileCount);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_MoveInfoEventHandler(int fileCount);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PullInfoEventHandler(int count);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_FilePullProgressEventHandler(int id, int progress);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PushInfoEventHandler(int count);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_FilePushProgressEventHandler(int id, int progress);
 
@@ -161,67 +154,51 @@ namespace SymeNo
     /// Each delegate's parameter list must match its sink method exactly, including the BStr
     /// marshaling, or the managed wrapper cannot forward the call.
     /// </summary>
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PostFileCopyEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string sourceFile, [MarshalAs(UnmanagedType.BStr)] string destFile, double size, int status);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PostFileDeleteEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string filename, double size, int status);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PostFileMoveEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string sourceFile, [MarshalAs(UnmanagedType.BStr)] string destFile, double size, int status);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PostFilePullEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string sourceFile, [MarshalAs(UnmanagedType.BStr)] string destFile, double size, int status);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PostFilePushEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string sourceFile, [MarshalAs(UnmanagedType.BStr)] string destFile, double size, int status);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PreFileCopyEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string sourceFile, [MarshalAs(UnmanagedType.BStr)] string destFile, double size);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PreFileDeleteEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string filename, double size);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PreFileMoveEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string sourceFile, [MarshalAs(UnmanagedType.BStr)] string destFile, double size);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PreFilePullEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string sourceFile, [MarshalAs(UnmanagedType.BStr)] string destFile, double size);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PreFilePushEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string sourceFile, [MarshalAs(UnmanagedType.BStr)] string destFile, double size);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_DeleteInfoEventHandler(int fileCount);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_TouchInfoEventHandler(int count);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PreFileTouchEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string file);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_PostFileTouchEventHandler(int id, [MarshalAs(UnmanagedType.BStr)] string file, int status);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_ConnectionEventEventHandler(int eventType, [MarshalAs(UnmanagedType.BStr)] string message);
 
-    [TypeLibTypeAttribute(((short)(16)))]
     [ComVisibleAttribute(false)]
     public delegate void _DTalleraCETPxEvents_ConnectionEventAltEventHandler(int eventType, [MarshalAs(UnmanagedType.BStr)] string eventMsg);
 }

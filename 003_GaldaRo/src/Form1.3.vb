@@ -194,7 +194,7 @@ Partial Public Class Form1
             Dim h1 As Integer
             Dim closeResult As Short
             h1 = FindWindow(vbNullString, "GaldaRo")
-            If h1 <> 0 Then closeResult = SendMessage(h1, WM_CLOSE, 0&, 0&)
+            If h1 <> 0 Then closeResult = SendMessage(h1, WM_CLOSE, 0, 0&)
             Me.Text = Mid(Me.Text, 2)
         End If
 

@@ -93,19 +93,4 @@ Partial Public Class Form1
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
-    ''' <summary>
-    ''' The field order matches the shell's BROWSEINFO structure. Its pointer fields fit in Integer
-    ''' only in a 32-bit process.
-    ''' </summary>
-    Private Structure BrowseInfo
-        Dim hWndOwner As Integer
-        Dim pIDLRoot As Integer
-        Dim pszDisplayName As Integer
-        Dim lpszTitle As Integer
-        Dim ulFlags As Integer
-        Dim lpfnCallback As Integer
-        Dim lParam As Integer
-        Dim iImage As Integer
-    End Structure
-
 End Class

@@ -1,0 +1,4 @@
+Partial Public Class Form1
+    Private Sub InitializeComponent()
+    End Sub
+End Class
