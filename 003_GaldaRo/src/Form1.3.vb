@@ -523,8 +523,8 @@ startme:
         temp1 = Me.ClientSize.Width / xx
         temp2 = Me.ClientSize.Height / yy
         ' Index 0 of the second dimension is not visited.
-        For i = 1 To tag.GetUpperBound(1)
-            mudar(Me, tag(0, i), i, temp1, temp2)
+        For i = 1 To s_Pos.GetUpperBound(1)
+            mudar(Me, s_Pos(0, i), i, temp1, temp2)
         Next
 
     End Sub
@@ -534,6 +534,8 @@ startme:
     ''' </summary>
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         NotifyIcon1.Visible = False
+        ' Application.Exit raises Closing on every open form again.
+        RemoveHandler Me.Closing, AddressOf Form1_Closing
         System.Windows.Forms.Application.Exit()
     End Sub
 End Class

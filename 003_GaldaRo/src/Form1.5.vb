@@ -678,11 +678,11 @@ Partial Public Class Form1
         Else
 
             Application.DoEvents()
-            ' folderProperties(1) is used as the entry count. Entries flagged 1 go to the file
+            ' folderProperties is the entry count. Entries flagged 1 go to the file
             ' list with their full device path; entries flagged 0 go to the directory list
             ' relative to the root.
             If TalleraCETPx1.GetFileListEx(dirtoread3 + "\" + "*.*", fileProperties, FolderName, folderProperties, "/s") = True Then
-                For fileSize = 0 To folderProperties(1) - 1
+                For fileSize = 0 To folderProperties - 1
 
                     If FolderName(fileSize) = 1 Then
                         Writeme(SPVFileToWriteTO, fileProperties(fileSize))

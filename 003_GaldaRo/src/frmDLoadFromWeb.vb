@@ -150,6 +150,7 @@ Public Class frmDLoadFromWeb
     End Sub
 
     Private Sub ViewCompleteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewCompleteButton.Click
+        System.Diagnostics.Process.Start(SafeFileName)
     End Sub
 
     Private Sub btnSaveURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveURL.Click

@@ -82,9 +82,8 @@ Friend Class frmSphonedir5
             lstFiles.Items.Clear()
             If TalleraCETPx1.GetFileList(path, FileList, FilesInDir, FolderList) Then
                 Dim i As Integer
-                ' The loop runs through FolderList(1) inclusive, and only entries whose FilesInDir
-                ' value is 0 are listed.
-                For i = 0 To CInt(FolderList(1))
+                ' Only entries whose FilesInDir value is 0 are listed.
+                For i = 0 To FolderList - 1
                     If FilesInDir(i) = 0 Then
                         lstFiles.Items.Add(FileList(i))
                     End If
@@ -132,7 +131,7 @@ Friend Class frmSphonedir5
         ' The path has no trailing backslash here, so one is added before the wildcard.
         If TalleraCETPx1.GetFileList(path & "\" & "*.*", FileList, FilesInDir, FolderList) Then
             Dim i As Integer
-            For i = 0 To CInt(FolderList(1))
+            For i = 0 To FolderList - 1
                 If FilesInDir(i) = 0 Then
                     lstFiles.Items.Add(FileList(i))
                 End If
@@ -179,7 +178,7 @@ Friend Class frmSphonedir5
         path = temppath2
         If TalleraCETPx1.GetFileList(path & "*.*", FileList, FilesInDir, FolderList) Then
             Dim i As Integer
-            For i = 0 To CInt(FolderList(1))
+            For i = 0 To FolderList - 1
                 If FilesInDir(i) = 0 Then
                     lstFiles.Items.Add(FileList(i))
                 End If

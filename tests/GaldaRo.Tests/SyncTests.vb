@@ -1,0 +1,82 @@
+''' <summary>
+''' The sync of pair 1 through the device stand-in.
+''' </summary>
+Public Class SyncTests
+
+    <Fact>
+    Public Sub SyncCopiesNewAndNewerFilesBothWays()
+        Dim device As String = NewDevice()
+        Dim pc As String = TempFolder()
+        WriteFile(pc, "a.txt", "a")
+        WriteFile(pc, "sub/b.txt", "b")
+        WriteFile(device, "Docs/c.txt", "c")
+        KeepFolder("PCDir.txt", pc)
+        KeepFolder("SPDir.txt", "\Docs")
+        Dim main As Form1 = StartMainWindow()
+
+        main.Sync.PerformClick()
+
+        Assert.Equal("c", File.ReadAllText(Path.Combine(pc, "c.txt")))
+        Assert.Equal("a", File.ReadAllText(Path.Combine(device, "Docs/a.txt")))
+        Assert.Equal("b", File.ReadAllText(Path.Combine(device, "Docs/sub/b.txt")))
+        Assert.Contains("File Sync From Device Completed Successfully.", LogOf(main))
+        Assert.Contains("File Sync To Device Completed Successfully.", LogOf(main))
+
+        WriteFile(pc, "c.txt", "changed")
+        File.SetLastWriteTime(Path.Combine(pc, "c.txt"), Now.AddMinutes(1))
+        main.Sync.PerformClick()
+
+        Assert.Equal("changed", File.ReadAllText(Path.Combine(device, "Docs/c.txt")))
+        Assert.Contains("Source File is not newer than destination file.", LogOf(main))
+    End Sub
+
+    <Fact>
+    Public Sub DeletionsAreCarriedAcrossOnlyWhenSynchronizeDeletionsIsOn()
+        Dim device As String = NewDevice()
+        Dim pc As String = TempFolder()
+        WriteFile(pc, "a.txt", "a")
+        WriteFile(pc, "d.txt", "d")
+        WriteFile(pc, "old/e.txt", "e")
+        Directory.CreateDirectory(Path.Combine(device, "Docs"))
+        KeepFolder("PCDir.txt", pc)
+        KeepFolder("SPDir.txt", "\Docs")
+        Dim main As Form1 = StartMainWindow()
+        main.Sync.PerformClick()
+
+        File.Delete(Path.Combine(device, "Docs/a.txt"))
+        main.Sync.PerformClick()
+        Assert.True(File.Exists(Path.Combine(device, "Docs/a.txt")))
+
+        main.MenuItem5.PerformClick()
+        File.Delete(Path.Combine(device, "Docs/a.txt"))
+        File.Delete(Path.Combine(pc, "d.txt"))
+        Directory.Delete(Path.Combine(device, "Docs/old"), True)
+        main.Sync.PerformClick()
+
+        Assert.False(File.Exists(Path.Combine(pc, "a.txt")))
+        Assert.False(File.Exists(Path.Combine(device, "Docs/d.txt")))
+        Assert.False(Directory.Exists(Path.Combine(pc, "old")))
+        Assert.Contains("File Deletion Synchronized For: ", LogOf(main))
+    End Sub
+
+    <Theory>
+    <InlineData(False, "\Docs", "Please Ensure The Mobile Device Is Connected")>
+    <InlineData(True, PcPrompt, "You must select a directory to synchronize to for both the Device as well as the PC")>
+    <InlineData(True, "\Temp", "Synchronizing any of the directories to the \Temp directory may result in data loss.  Please select another destination on the Device")>
+    Public Sub SyncRefusesAndChangesNothing(ByVal deviceThere As Boolean, ByVal deviceFolder As String, ByVal message As String)
+        Dim device As String = NewDevice()
+        Dim pc As String = TempFolder()
+        WriteFile(pc, "a.txt", "a")
+        WriteFile(device, "Docs/c.txt", "c")
+        If Not deviceThere Then Environment.SetEnvironmentVariable("GALDARO_DEVICE_DIR", Path.Combine(device, "gone"))
+        KeepFolder("PCDir.txt", IIf(deviceFolder = PcPrompt, PcPrompt, pc))
+        KeepFolder("SPDir.txt", IIf(deviceFolder = PcPrompt, "\Docs", deviceFolder))
+        Dim main As Form1 = StartMainWindow()
+
+        Assert.Equal(message, MessageShownBy(Sub() main.Sync.PerformClick()))
+
+        Assert.Equal({Path.Combine(pc, "a.txt")}, Directory.GetFiles(pc))
+        Assert.Equal({Path.Combine(device, "Docs", "c.txt")}, Directory.GetFiles(Path.Combine(device, "Docs")))
+    End Sub
+
+End Class
