@@ -39,13 +39,14 @@ Public Class OptionsTests
         SaveSetting("RSSYNC", "Settings", "cont", "1")
         SaveSetting("RSSYNC", "Settings", "conttime", "300")
         Dim main As Form1 = StartMainWindow()
-
-        WriteFile(pc, "first.txt", "1")
-        WaitFor(Function() File.Exists(Path.Combine(device, "Docs/first.txt")))
-        WriteFile(pc, "second.txt", "2")
-        WaitFor(Function() File.Exists(Path.Combine(device, "Docs/second.txt")))
-
-        main.MenuItem21.PerformClick()
+        Try
+            WriteFile(pc, "first.txt", "1")
+            WaitFor(Function() File.Exists(Path.Combine(device, "Docs/first.txt")))
+            WriteFile(pc, "second.txt", "2")
+            WaitFor(Function() File.Exists(Path.Combine(device, "Docs/second.txt")))
+        Finally
+            If main.MenuItem21.Checked Then main.MenuItem21.PerformClick()
+        End Try
         Assert.Equal("0", GetSetting("RSSYNC", "Settings", "cont"))
     End Sub
 

@@ -31,6 +31,8 @@ Public Module TestSupport
             KeepFolder("PCDir" & i & ".txt", PcPrompt)
             KeepFolder("SPDir" & i & ".txt", DevicePrompt)
         Next
+        File.WriteAllText(Path.Combine(ProgramFolder, "WWW.txt"), "")
+        File.WriteAllText(Path.Combine(ProgramFolder, "WWWINDFiles.txt"), "")
         KeepFolder("WWWINDPCPath.txt", PcPrompt)
         KeepFolder("WWWINDDevicePath.txt", DevicePrompt)
         ' As at a new start, the form for pairs 2-6 is made anew and writes its settings.
