@@ -109,9 +109,10 @@ namespace Stubs
             {
                 FileInfo file = files[id];
                 string dest = Path.Combine(destFolder, file.FullName.Substring(sourceFolder.Length + 1));
-                // Status 1: copied, 3: the source is not newer than its copy, 0: failed.
+                // Status 1: copied, 3: the source is not newer than its copy, 0: failed. Times are
+                // compared in microseconds, all that a copy's time keeps here.
                 int status;
-                if (HasOption(options, 'd') && File.Exists(dest) && file.LastWriteTimeUtc <= File.GetLastWriteTimeUtc(dest))
+                if (HasOption(options, 'd') && File.Exists(dest) && file.LastWriteTimeUtc.Ticks / 10 <= File.GetLastWriteTimeUtc(dest).Ticks / 10)
                 {
                     status = 3;
                 }

@@ -28,6 +28,11 @@ Public Class SyncTests
 
         Assert.Equal("changed", File.ReadAllText(Path.Combine(device, "Docs/c.txt")))
         Assert.Contains("Source File is not newer than destination file.", LogOf(main))
+
+        main.Sync.PerformClick()
+
+        Assert.Contains("No files To Copy From The Device", LogOf(main))
+        Assert.Contains("No Files To Copy To The Device", LogOf(main))
     End Sub
 
     <Fact>
