@@ -109,6 +109,8 @@ Partial Public Class Form1
     ''' MenuItem21 is checked.
     ''' </summary>
     Public Sub Sync_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Sync.Click
+        ' One handler: each one added would run the sync once more at every tick.
+        RemoveHandler t3.Elapsed, AddressOf TimerFired
         AddHandler t3.Elapsed, New ElapsedEventHandler(AddressOf TimerFired)
 
         Dim interval1 As String

@@ -139,8 +139,13 @@ Partial Public Class Form1
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
+    ''' <summary>
+    ''' Exit may come while a sync runs (its DoEvents lets the tray menu through), where closing
+    ''' alone leaves Mono's message loop running: End ends the program once the forms are closed.
+    ''' </summary>
     Private Sub MenuItem13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
         Me.Close()
+        End
     End Sub
 
     Private Sub MenuItem5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
@@ -198,6 +203,7 @@ Partial Public Class Form1
             SaveSetting("RSSYNC", "Settings", "conttime", conttime)
             SaveSetting("RSSYNC", "Settings", "cont", "1")
             MenuItem21.Checked = True
+            RemoveHandler t3.Elapsed, AddressOf TimerFired
             AddHandler t3.Elapsed, AddressOf TimerFired
             t3.Interval = CDbl(conttime)
             t3.Start()

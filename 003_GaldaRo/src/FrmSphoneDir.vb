@@ -94,6 +94,8 @@ Friend Class frmSphoneDir
             Else
                 lstFiles.Items.Add("Unable to Get File List.")
                 lstFiles.Items.Add("Make sure device is properly connected.")
+                List1.Items.Add("Unable to Get File List.")
+                List1.Items.Add("Make sure device is properly connected.")
             End If
 		Catch ex As Exception
 			' The cursor reset sits after the Try so it runs on failure too.

@@ -48,7 +48,7 @@ Public Class DeviceFolderTests
 
         dialog.cmdBrowseSphone.PerformClick()
 
-        Assert.Contains("Unable to Get File List.", dialog.lstFiles.Items.Cast(Of String))
+        Assert.Contains("Unable to Get File List.", Listed(dialog))
         dialog.Close()
     End Sub
 

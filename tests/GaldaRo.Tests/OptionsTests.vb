@@ -37,13 +37,23 @@ Public Class OptionsTests
         KeepFolder("PCDir.txt", pc)
         KeepFolder("SPDir.txt", "\Docs")
         SaveSetting("RSSYNC", "Settings", "cont", "1")
-        SaveSetting("RSSYNC", "Settings", "conttime", "300")
+        SaveSetting("RSSYNC", "Settings", "conttime", "500")
         Dim main As Form1 = StartMainWindow()
         Try
             WriteFile(pc, "first.txt", "1")
             WaitFor(Function() File.Exists(Path.Combine(device, "Docs/first.txt")))
             WriteFile(pc, "second.txt", "2")
             WaitFor(Function() File.Exists(Path.Combine(device, "Docs/second.txt")))
+
+            main.ChkLogSync.Checked = True
+            main.Sync.PerformClick()
+            main.Sync.PerformClick()
+            main.Sync.PerformClick()
+            File.WriteAllText(Path.Combine(ProgramFolder, "sync.log"), "")
+            Dim start As Date = Now
+            WaitFor(Function() Now > start.AddSeconds(2.1))
+            Dim syncs As Integer = ProgramFile("sync.log").Split({"Comparing Directory Status For"}, StringSplitOptions.None).Length - 1
+            Assert.InRange(syncs, 1, 5)
         Finally
             If main.MenuItem21.Checked Then main.MenuItem21.PerformClick()
         End Try
