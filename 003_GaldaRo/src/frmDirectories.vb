@@ -103,44 +103,15 @@ Friend Class frmDirectories
 		frm.Show()
 	End Sub
 
-	Private Sub txtpcdir1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtpcdir1.TextChanged
-		SaveDir(txtpcdir1, "PCDir1.txt", PCPrompt)
+	''' <summary>
+	''' Box k goes to PCDirk.txt or SPDirk.txt, k being the last character of its name.
+	''' </summary>
+	Private Sub txtPCdir_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtpcdir1.TextChanged, txtPCdir2.TextChanged, txtPCdir3.TextChanged, txtPCdir4.TextChanged, txtPCdir5.TextChanged
+		SaveDir(sender, "PCDir" & Microsoft.VisualBasic.Right(sender.Name, 1) & ".txt", PCPrompt)
 	End Sub
 
-	Private Sub txtPCdir2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPCdir2.TextChanged
-		SaveDir(txtPCdir2, "PCDir2.txt", PCPrompt)
-	End Sub
-
-	Private Sub txtPCdir3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPCdir3.TextChanged
-		SaveDir(txtPCdir3, "PCDir3.txt", PCPrompt)
-	End Sub
-
-	Private Sub txtPCdir4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPCdir4.TextChanged
-		SaveDir(txtPCdir4, "PCDir4.txt", PCPrompt)
-	End Sub
-
-	Private Sub txtPCdir5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPCdir5.TextChanged
-		SaveDir(txtPCdir5, "PCDir5.txt", PCPrompt)
-	End Sub
-
-	Private Sub txtSPVpath1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSPVpath1.TextChanged
-		SaveDir(txtSPVpath1, "SPDir1.txt", DevicePrompt)
-	End Sub
-
-	Private Sub txtSPVpath2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSPVpath2.TextChanged
-		SaveDir(txtSPVpath2, "SPDir2.txt", DevicePrompt)
-	End Sub
-
-	Private Sub txtSPVpath3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSPVpath3.TextChanged
-		SaveDir(txtSPVpath3, "SPDir3.txt", DevicePrompt)
-	End Sub
-
-	Private Sub txtSPVpath4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSPVpath4.TextChanged
-		SaveDir(txtSPVpath4, "SPDir4.txt", DevicePrompt)
-	End Sub
-
-	Private Sub txtSPVpath5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSPVpath5.TextChanged
-		SaveDir(txtSPVpath5, "SPDir5.txt", DevicePrompt)
+	Private Sub txtSPVpath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSPVpath1.TextChanged, txtSPVpath2.TextChanged, txtSPVpath3.TextChanged, txtSPVpath4.TextChanged, txtSPVpath5.TextChanged
+		SaveDir(sender, "SPDir" & Microsoft.VisualBasic.Right(sender.Name, 1) & ".txt", DevicePrompt)
 	End Sub
 
 	Private Sub cmdBrowsePC1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowsePC1.Click
