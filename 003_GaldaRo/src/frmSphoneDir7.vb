@@ -145,10 +145,10 @@ Public Class frmSphoneDir7
 		testing.txtBrowseDevice.Text = CStr(object1)
 		
 		' WriteLine stores the path in quotes and Input reads it back without them.
-		FileOpen(1, VB6.GetPath() & "\SPDir5.txt", OpenMode.Output)
+		FileOpen(1, VB6.GetPath() & "\WWWDevicePath.txt", OpenMode.Output)
 		WriteLine(1, testing.txtBrowseDevice.Text)
 		FileClose(1)
-		FileOpen(1, VB6.GetPath() & "\SPDir5.txt", OpenMode.Input)
+		FileOpen(1, VB6.GetPath() & "\WWWDevicePath.txt", OpenMode.Input)
 		Input(1, object1)
 		FileClose(1)
 		

@@ -133,15 +133,15 @@ Public Class frmSphoneDir8
         formuse.txtBrowseDevice.Text = myinfo
 
 
-        ' OpenMode.Output truncates SPDir5.txt, so it only ever holds the last opened path.
+        ' OpenMode.Output truncates WWWINDDevicePath.txt, so it only ever holds the last opened path.
         ' WriteLine quotes the string and Input strips the quotes when reading it back.
-        FileOpen(1, Compatibility.VB6.Support.GetPath + "\SPDir5.txt", OpenMode.Output)
+        FileOpen(1, Compatibility.VB6.Support.GetPath + "\WWWINDDevicePath.txt", OpenMode.Output)
 
         WriteLine(1, formuse.txtBrowseDevice.Text)
 
         FileClose(1)
 
-        FileOpen(1, Compatibility.VB6.Support.GetPath + "\SPDir5.txt", OpenMode.Input)
+        FileOpen(1, Compatibility.VB6.Support.GetPath + "\WWWINDDevicePath.txt", OpenMode.Input)
         Input(1, myinfo)
         FileClose(1)
 

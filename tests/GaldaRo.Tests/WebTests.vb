@@ -36,6 +36,7 @@ Public Class WebTests
         Directory.CreateDirectory(Path.Combine(device, "Web"))
         KeepFolder("PCDir.txt", pc)
         KeepFolder("SPDir.txt", "\Docs")
+        KeepFolder("SPDir5.txt", "\Program Files")
         Dim main As Form1 = StartMainWindow()
         main.MenuItem18.PerformClick()
         Dim files As frmDloadFilesFromWeb = Application.OpenForms.OfType(Of frmDloadFilesFromWeb).Last()
@@ -44,7 +45,14 @@ Public Class WebTests
             files.btnSaveURL.PerformClick()
         Next
         files.txtLocationOnHD.Text = webFolder
-        files.txtBrowseDevice.Text = "\Web"
+        WithModal(Sub() files.btnBrowseDevice.PerformClick(),
+                  Sub(window)
+                      Dim dialog As frmSphoneDir8 = window
+                      dialog.cmdBrowseSphone.PerformClick()
+                      dialog.lstFiles.FocusedItem = dialog.lstFiles.Items.Cast(Of ListViewItem).First(Function(item) item.Text = "\Web")
+                      DoubleClick(dialog.lstFiles)
+                      dialog.Command1.PerformClick()
+                  End Sub)
         files.btnSaveAndClose.PerformClick()
         main.chkWebDload.Checked = True
 
@@ -58,6 +66,27 @@ Public Class WebTests
         Assert.Contains("File Saved: http://localhost/file.txt", LogOf(main))
         Assert.Contains("File Not Saved: http://localhost/missing.txt", LogOf(main))
         Assert.Equal("served", File.ReadAllText(Path.Combine(device, "Web/file.txt")))
+        Assert.Equal("""\Program Files""", ProgramFile("SPDir5.txt").Trim())
+    End Sub
+
+    <Fact>
+    Public Sub WebPagesDeviceFolderIsKeptInItsOwnFile()
+        Directory.CreateDirectory(Path.Combine(NewDevice(), "Pages"))
+        KeepFolder("SPDir5.txt", "\Program Files")
+        StartMainWindow().MenuItem17.PerformClick()
+        Dim web As frmDLoadFromWeb = Application.OpenForms.OfType(Of frmDLoadFromWeb).Last()
+        WithModal(Sub() web.btnBrowseDevice.PerformClick(),
+                  Sub(window)
+                      Dim dialog As frmSphoneDir7 = window
+                      dialog.cmdBrowseSphone.PerformClick()
+                      dialog.lstFiles.SelectedItem = "\Pages"
+                      DoubleClick(dialog.lstFiles)
+                      dialog.Command1.PerformClick()
+                  End Sub)
+        web.Close()
+
+        Assert.Equal("\Pages", ProgramFile("WWWDevicePath.txt").Trim())
+        Assert.Equal("""\Program Files""", ProgramFile("SPDir5.txt").Trim())
     End Sub
 
 End Class
