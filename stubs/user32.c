@@ -13,7 +13,7 @@ int GetMenuItemCount(void *hMenu)
     return 0;
 }
 
-void *RemoveMenu(void *hMenu, int nPosition, int64_t wFlags)
+void *RemoveMenu(void *hMenu, int nPosition, int wFlags)
 {
     return 0;
 }

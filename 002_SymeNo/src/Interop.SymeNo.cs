@@ -95,10 +95,10 @@ namespace SymeNo
 			{
 				// The count is captured before RemoveAt. So "count <= 1" below means this was the
 				// only helper across all event kinds, not just this kind.
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
-				// With an empty list the method returns without doing anything, so removing a
-				// handler that was never added is a no-op.
+				// With no list or an empty one the method returns without doing anything, so
+				// removing a handler that was never added is a no-op.
 				if (0 < count)
 				{
 					do 
@@ -162,7 +162,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -218,7 +218,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -272,7 +272,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -326,7 +326,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -380,7 +380,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -434,7 +434,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -488,7 +488,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -542,7 +542,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -596,7 +596,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -650,7 +650,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -704,7 +704,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -758,7 +758,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -812,7 +812,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -866,7 +866,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -920,7 +920,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -975,7 +975,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1029,7 +1029,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1083,7 +1083,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1137,7 +1137,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1191,7 +1191,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{
@@ -1245,7 +1245,7 @@ namespace SymeNo
 		{
 			lock(this)
 			{
-				int count = m_aEventSinkHelpers.Count;
+				int count = (m_aEventSinkHelpers == null) ? 0 : m_aEventSinkHelpers.Count;
 				int index = 0;
 				if (0 < count)
 				{

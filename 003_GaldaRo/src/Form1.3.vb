@@ -194,7 +194,7 @@ Partial Public Class Form1
             Dim h1 As Integer
             Dim closeResult As Short
             h1 = FindWindow(vbNullString, "GaldaRo")
-            If h1 <> 0 Then closeResult = SendMessage(h1, WM_CLOSE, 0, 0&)
+            If h1 <> 0 Then closeResult = SendMessage(h1, WM_CLOSE, 0, 0)
             Me.Text = Mid(Me.Text, 2)
         End If
 
@@ -408,6 +408,7 @@ ReadDel:
         OpenReg8 = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\VB and VBA Program Settings\RSSYNC\settings")
         If Not OpenReg8 Is Nothing Then
             Data = OpenReg8.GetValue("Deletion")
+            OpenReg8.Close()
         End If
 
         ' With Option Strict Off, a missing key or value leaves Data as Nothing, which compares
@@ -432,7 +433,7 @@ ReadCont:
             MenuItem21.Checked = True
             System.Windows.Forms.Application.DoEvents()
             migtime = GetSetting("RSSYNC", "Settings", conttime, "")
-            SaveSetting("RSSYNC", "Settings", RetVal, "1")
+            SaveSetting("RSSYNC", "Settings", cont, "1")
             AddHandler t3.Elapsed, AddressOf TimerFired
             t3.Enabled = True
             ' The conttime setting is used directly as the timer interval, which is in

@@ -320,11 +320,11 @@ Partial Public Class Form1
                             End If
 
                         Catch ex As Exception
-                            ' An exception here skips the After lists and the log below, and only
-                            ' Sync is re-enabled.
+                            ' The failure is logged, and the run still rebuilds the After lists,
+                            ' writes the log and gives the window back below.
                             Sync.Enabled = True
 
-                            Exit Sub
+                            List1.Items.Add("Synchronization Failed: " & ex.Message, 10).EnsureVisible()
                         End Try
 
 
@@ -344,7 +344,7 @@ Partial Public Class Form1
                         WriteAfterSPV("SP1After.txt", "spdir.txt", "SPDIR1After.txt")
 
                         Dim ok1 As Object
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox1", "")
+                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox1", "0")
 
                         ' A value of "0" means the pair is active. SyncFunc skips a pair stored as
                         ' "1".
@@ -361,7 +361,7 @@ Partial Public Class Form1
                             Call WriteAfterSPV("SP2After.txt", "spdir1.txt", "SPDIR2After.txt")
 
                         End If
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox2", "")
+                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox2", "0")
 
                         If ok1 = 0 Then
                             Call ClearFile("PC3After.txt")
@@ -376,7 +376,7 @@ Partial Public Class Form1
                             Call WriteAfterSPV("SP3After.txt", "spdir2.txt", "SPDIR3After.txt")
 
                         End If
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox3", "")
+                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox3", "0")
 
                         If ok1 = 0 Then
                             Call ClearFile("PC4After.txt")
@@ -392,7 +392,7 @@ Partial Public Class Form1
 
                         End If
 
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox4", "")
+                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox4", "0")
 
                         If ok1 = 0 Then
                             Call ClearFile("PC5After.txt")
@@ -407,7 +407,7 @@ Partial Public Class Form1
                             Call WriteAfterSPV("SP5After.txt", "spdir4.txt", "SPDIR5After.txt")
 
                         End If
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox5", "")
+                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox5", "0")
 
                         If ok1 = 0 Then
                             ' Windows file names ignore case, so "PC6after.txt" is the same file
@@ -606,6 +606,7 @@ Partial Public Class Form1
         End If
 
 checktemp:
+        Me.Cursor = Cursors.Default
 
     End Function
 
@@ -635,22 +636,27 @@ checktemp:
 
                 If SubDirectories(xx) = 1 Then
                     LineOUT = Files(xx)
-                    ' String.Replace removes the root wherever it occurs, not only at the start,
-                    ' and it matches case exactly. With root "\Data", "\Data\Old\Data\a.txt"
-                    ' becomes "\Old\a.txt". With root "\", every backslash goes, so "\a\b.txt"
-                    ' becomes "ab.txt". An empty root makes Replace throw.
-                    SubDirOut = LineOUT.Replace(SearchText1, "")
+                    SubDirOut = BelowRoot(LineOUT, SearchText1)
                     Call Writeme(SPVtxtFileBefore, SubDirOut)
                     ThirdListBoxToClear.Items.Add(SubDirOut)
                 ElseIf SubDirectories(xx) = 0 Then
                     LineOUT = Files(xx)
-                    SubDirOut = LineOUT.Replace(SearchText1, "")
+                    SubDirOut = BelowRoot(LineOUT, SearchText1)
                     DirectoryListbox1ForSPV.Items.Add(SubDirOut)
 
                 End If
 
             Next xx
         End If
+    End Function
+
+    ''' <summary>
+    ''' A device path with only its leading root taken off, so the rest keeps its backslash:
+    ''' "\Data\Old\Data\a.txt" under "\Data" gives "\Old\Data\a.txt", and "\a\b.txt" under "\"
+    ''' stays "\a\b.txt". A path outside the root is given back as it is.
+    ''' </summary>
+    Private Function BelowRoot(ByVal devicePath As String, ByVal root As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(devicePath, "^" & System.Text.RegularExpressions.Regex.Escape(root.TrimEnd("\"c)) & "(?=\\|$)", "")
     End Function
 
 End Class

@@ -178,7 +178,7 @@ Partial Public Class Form1
                 line2 = line1
 
                 Dim colorreplace As String
-                colorreplace = line2.Replace(TxtSPVDirString, "")
+                colorreplace = BelowRoot(line2, TxtSPVDirString)
 
                 FourthListBoxToClear.Items.Add(colorreplace)
 
@@ -585,10 +585,12 @@ Partial Public Class Form1
 
                 LSTSPVDirFinding = CStr(LSTSPV.Items.Item(RowIndexSPVDir))
 
-                LSTPCDirFindings2 = LSTSPVDirFinding.Replace(CurrentSPVDirPath, "")
+                ' The entries are already relative to the device root (WriteAfterSPV), so the
+                ' root is not taken off again.
+                LSTPCDirFindings2 = LSTSPVDirFinding
 
-                ' An empty remainder means the entry was the device root itself. Skipping it keeps
-                ' the whole PC source folder from being removed.
+                ' An empty entry would name the PC root itself. Skipping it keeps the whole PC
+                ' source folder from being removed.
                 If LSTPCDirFindings2 = "" Then
                 Else
                     ' Example: PC root "C:\Sync" plus remainder "\Old" gives "C:\Sync\Old".
@@ -613,7 +615,7 @@ Partial Public Class Form1
                                 filecounttemp = CStr(FileListBox.Items.Item(RowIndex))
 
 
-                                If filecounttemp <> "" Then
+                                If filecounttemp.StartsWith(LSTPCDirFindings2 & "\") Then
                                     List1.Items.Add("File Deletion Synchronized For: " & CurrentPCDirPath & FileListBox.Items.Item(RowIndex), 11)
                                     List1.Items.Add("")
 
@@ -691,7 +693,7 @@ Partial Public Class Form1
                         rootfolderright = fileProperties(fileSize)
                         ' Example: root "\My Documents" and entry "\My Documents\Work" give
                         ' "\Work".
-                        fnstring = rootfolderright.Replace((dirtoread3), "")
+                        fnstring = BelowRoot(rootfolderright, dirtoread3)
 
                         fnarray = fnstring
                         Dim CurrentChar As String = Microsoft.VisualBasic.Right(fnarray, 1)

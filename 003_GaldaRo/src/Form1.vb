@@ -268,7 +268,7 @@ Partial Public Class Form1
 
     ' ****************************** BEGIN SUPPORT FOR NT ICON**************** *************
     ' For the New 32 bit version
-    Public Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Long) As Integer
+    Public Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     ''' <summary>
     ''' WM_USER is &amp;H400, so WM_USER+9 = &amp;H409. Colours sent with these messages are
     ''' COLORREF values (&amp;H00BBGGRR), not .NET ARGB.
@@ -284,7 +284,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Const MF_BYPOSITION As Integer = &H400&
     Private Const MF_REMOVE As Integer = &H1000&
-    Private Declare Function RemoveMenu Lib "user32" (ByVal hMenu As IntPtr, ByVal nPosition As Integer, ByVal wFlags As Long) As IntPtr
+    Private Declare Function RemoveMenu Lib "user32" (ByVal hMenu As IntPtr, ByVal nPosition As Integer, ByVal wFlags As Integer) As IntPtr
     ''' <summary>
     ''' With bRevert False this returns the window's own copy of the system menu for editing. True
     ''' resets the menu to the default.
@@ -297,8 +297,8 @@ Partial Public Class Form1
     Private Declare Function DrawMenuBar Lib "user32" (ByVal hwnd As IntPtr) As Boolean
     Private Const MF_DISABLED As Integer = &H2&
     ''' <summary>
-    ''' Overloads the declaration above, and the types of the caller's hwnd and lParam decide which
-    ''' one is bound.
+    ''' Overloads the declaration above, and the type of the caller's hwnd decides which one is
+    ''' bound.
     ''' </summary>
     Public Declare Function SendMessage Lib "user32.dll" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     '*****************END SUPPORT FOR NT ICON *************************************

@@ -127,8 +127,9 @@ Public Class WebParser
         m_NumberFound = 0
         m_Abort = False
         m_CurrentExpression = sRegEXP
-        ' The array bound is an upper index, so NumOfGroups 3 gives sItems(0 To 2).
-        m_NumberOfGroups = NumOfGroups - 1
+        ' The array bound is an upper index and groups are numbered from 1, so NumOfGroups 3
+        ' gives sItems(0 To 3), as ParseLinks sets 2 for its two groups.
+        m_NumberOfGroups = NumOfGroups
 
         StartThread()
     End Sub
@@ -236,12 +237,12 @@ Public Class WebParser
         Dim Ret_VALUE  As String = sNewStringBuildFromURL.Replace(strStringToFind, sNewStringBuildFromURL)
         If InStr(Ret_VALUE , m_UrlPath_) <= 0 Then
             If Ret_VALUE  <> "" Then
-                ' Replace changes every occurrence of the link text in the file, not just this
-                ' href.
-                strContents = strContents.Replace(strStringToFind, m_UrlPath_ & Ret_VALUE  & ".htm")
+                ' Only an href whose whole target is this link changes, not other text or a
+                ' longer target that holds it.
+                strContents = HrefTo(strStringToFind).Replace(strContents, "${1}" & (m_UrlPath_ & Ret_VALUE  & ".htm").Replace("$", "$$"))
             End If
         Else
-            strContents = strContents.Replace(strStringToFind, Ret_VALUE  + ".htm")
+            strContents = HrefTo(strStringToFind).Replace(strContents, "${1}" & (Ret_VALUE  + ".htm").Replace("$", "$$"))
         End If
 
         ' Write file
@@ -250,6 +251,13 @@ Public Class WebParser
         WriteFile.Close()
     End Sub
 
+
+    ''' <summary>
+    ''' Matches an href whose target is exactly link, with "href=" and its quote as group 1.
+    ''' </summary>
+    Private Function HrefTo(ByVal link As String) As Regex
+        Return New Regex("(href\s*=\s*[""' ]?)" & Regex.Escape(link) & "(?=[ '"">])", RegexOptions.IgnoreCase)
+    End Function
 
     Private Function MakeSafeFilename(ByVal strAny As String) As String
         strAny = Regex.Replace(strAny, "^http://", "", RegexOptions.IgnoreCase)

@@ -116,7 +116,7 @@ Public Class frmSphoneDir7
 		txtSphonePath.Text = Replace(newSphonePath, "\\", "\")
 		
 		Dim sphonePath As String
-		testing = New frmDLoadFromWeb()
+		testing = frmDLoadFromWeb.TBox1.FindForm()
 		testing.txtBrowseDevice.Text = txtSphonePath.Text
 		
 		sphonePath = Replace(txtSphonePath.Text, "\\", "\")
@@ -217,8 +217,9 @@ Public Class frmSphoneDir7
 		' unchanged.
 		Dim Cancel As Short = eventArgs.Cancel
 		
-		WebDload.Enabled = True
-		WebDload.txtBrowseDevice.Text = txtSphonePath.Text
+		' The folder goes to the web form that opened this dialog (its box is TBox1).
+		frmDLoadFromWeb.TBox1.FindForm().Enabled = True
+		frmDLoadFromWeb.TBox1.Text = txtSphonePath.Text
 		
 		eventArgs.Cancel = Cancel
 	End Sub

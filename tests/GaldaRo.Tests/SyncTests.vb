@@ -65,6 +65,51 @@ Public Class SyncTests
     End Sub
 
     <Theory>
+    <InlineData("\")>
+    <InlineData("\Data")>
+    Public Sub DeletionsUnderTheDeviceFolderReachTheSameItemsOnThePC(ByVal deviceFolder As String)
+        Dim device As String = NewDevice()
+        Dim pc As String = TempFolder()
+        Dim local As String = Path.Combine(device, deviceFolder.TrimStart("\"c))
+        ' The device folder's name again below it.
+        WriteFile(local, "Old/Data/a.txt", "a")
+        WriteFile(local, "Old/a.txt", "a")
+        WriteFile(local, "Old/Data/Gone/g.txt", "g")
+        KeepFolder("PCDir.txt", pc)
+        KeepFolder("SPDir.txt", deviceFolder)
+        Dim main As Form1 = StartMainWindow()
+        main.MenuItem5.PerformClick()
+        main.Sync.PerformClick()
+
+        File.Delete(Path.Combine(local, "Old/Data/a.txt"))
+        Directory.Delete(Path.Combine(local, "Old/Data/Gone"), True)
+        WriteFile(pc, "Old/Data/new.txt", "n")
+        main.Sync.PerformClick()
+
+        Assert.False(File.Exists(Path.Combine(pc, "Old/Data/a.txt")))
+        Assert.False(Directory.Exists(Path.Combine(pc, "Old/Data/Gone")))
+        Assert.Equal("a", File.ReadAllText(Path.Combine(pc, "Old/a.txt")))
+        Assert.Equal("n", File.ReadAllText(Path.Combine(local, "Old/Data/new.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub DeviceLostDuringTheSyncIsLoggedAndTheWindowIsGivenBack()
+        Dim device As String = NewDevice()
+        Dim pc As String = TempFolder()
+        WriteFile(device, "Docs/c.txt", "c")
+        KeepFolder("PCDir.txt", pc)
+        KeepFolder("SPDir.txt", "\Docs")
+        Dim main As Form1 = StartMainWindow()
+        AddHandler main.TalleraCETPx1.PullInfo, Sub() Environment.SetEnvironmentVariable("GALDARO_DEVICE_DIR", Path.Combine(device, "gone"))
+
+        main.Sync.PerformClick()
+
+        Assert.Contains("Synchronization Failed: ", LogOf(main))
+        Assert.True(main.Command1.Enabled)
+        Assert.False(main.Timer1.Enabled)
+    End Sub
+
+    <Theory>
     <InlineData(False, "\Docs", "Please Ensure The Mobile Device Is Connected")>
     <InlineData(True, PcPrompt, "You must select a directory to synchronize to for both the Device as well as the PC")>
     <InlineData(True, "\Temp", "Synchronizing any of the directories to the \Temp directory may result in data loss.  Please select another destination on the Device")>
