@@ -221,19 +221,20 @@ Public Class frmDLoadFromWeb
 
         For z = 0 To (ListBox1.Items.Count - 1)
             ' An address whose page was not saved above is passed over.
-            If Not IO.File.Exists(Application.StartupPath & "/" & MakeSafeFilename(ListBox1.Items.Item(z)) & ".htm") Then Continue For
+            Dim page As String = Application.StartupPath & "/" & MakeSafeFilename(ListBox1.Items.Item(z)) & ".htm"
+            If Not IO.File.Exists(page) Then Continue For
             ' MyFileName must be set before ParseLinks, because WP_MatchFound joins relative links
             ' onto it as the base address.
             MyFileName = ListBox1.Items.Item(z)
-            WP.TextToParse = TextFromFile(Application.StartupPath & "/" & MakeSafeFilename(ListBox1.Items.Item(z)) & ".htm")
+            WP.TextToParse = TextFromFile(page)
             WP.ThreadName = "my parser"
             WP.ParseLinks()
 
             ' The file is read again so that the second pass starts from the text as it is on
             ' disk, not from what the first pass left in TextToParse.
-            WP.TextToParse = TextFromFile(Application.StartupPath & "/" & MakeSafeFilename(ListBox1.Items.Item(z)) & ".htm")
+            WP.TextToParse = TextFromFile(page)
             WP.ThreadName = "my parser2"
-            WP.ParseLinksAfter(Application.StartupPath & "/" & MakeSafeFilename(ListBox1.Items.Item(z)) & ".htm", MakeSafeFilename(ListBox1.Items.Item(z)) & "_")
+            WP.ParseLinksAfter(page, MakeSafeFilename(ListBox1.Items.Item(z)) & "_")
         Next
 
 
