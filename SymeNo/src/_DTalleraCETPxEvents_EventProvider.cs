@@ -26,29 +26,12 @@ namespace SymeNo
          private void Init()
 		{
 			System.Runtime.InteropServices.UCOMIConnectionPoint pCP = null;
-			// The identifier of the outgoing event interface. Guid(byte[]) requires exactly 16
-			// bytes, and the bytes are laid out in the Guid's internal field order.
-			System.Guid SRC_IID = new System.Guid(new byte[] {
-																  85,
-																  125,
-																  26,
-																  140,
-																  49,
-																  21,
-																  33,
-																  66,
-																  133,
-																  235,
-																  211,
-																  22,
-																  182,
-																  104,
-																  74,
-																  11});
+			// The identifier of the outgoing event interface.
+			System.Guid SRC_IID = typeof(_DTalleraCETPxEvents).GUID;
 			// If the container does not expose this interface, the call fails and the fields keep
 			// their earlier values. Nothing is subscribed in that case.
 			m_ConnectionPointContainer.FindConnectionPoint(ref SRC_IID,  out pCP);
-			m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(pCP));
+			m_ConnectionPoint = pCP;
 			// A fresh list on every Init, so helpers from an earlier connection point are never
 			// reused with the new one.
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -69,7 +52,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				// Advise comes before Add. If Advise throws, the helper never enters the list, so
 				// the list holds only helpers with a live cookie.
@@ -145,7 +128,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -201,7 +184,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -256,7 +239,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -310,7 +293,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -364,7 +347,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -418,7 +401,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -472,7 +455,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -526,7 +509,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -580,7 +563,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -634,7 +617,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -688,7 +671,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -742,7 +725,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -796,7 +779,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -850,7 +833,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -904,7 +887,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -959,7 +942,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -1013,7 +996,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -1067,7 +1050,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -1121,7 +1104,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -1175,7 +1158,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;
@@ -1229,7 +1212,7 @@ namespace SymeNo
 				{
 					Init();
 				}
-				_DTalleraCETPxEvents_SinkHelper helper = ((_DTalleraCETPxEvents_SinkHelper)(new _DTalleraCETPxEvents_SinkHelper()));
+				_DTalleraCETPxEvents_SinkHelper helper = new _DTalleraCETPxEvents_SinkHelper();
 				int cookie = 0;
 				m_ConnectionPoint.Advise(helper,  out cookie);
 				helper.m_dwCookie = cookie;

@@ -38,7 +38,7 @@ namespace SymeNo
         /// </summary>
         public int m_dwCookie;
 
-        public void ConnectionEventAlt(int a, string b)
+        public void ConnectionEventAlt(int eventType, string eventMsg)
         {
             // A null field means no handler is registered, and the event is dropped silently; the
             // component gets no sign that nobody listened.
@@ -46,16 +46,16 @@ namespace SymeNo
             {
                 // An exception thrown by a handler propagates out of this call into the
                 // component's COM call instead of being caught here.
-                m_ConnectionEventAltDelegate(a, b);
+                m_ConnectionEventAltDelegate(eventType, eventMsg);
                 return;
             }
         }
 
-        public void ConnectionEvent(int a, string b)
+        public void ConnectionEvent(int eventType, string message)
         {
             if (m_ConnectionEventDelegate != null)
             {
-                m_ConnectionEventDelegate(a, b);
+                m_ConnectionEventDelegate(eventType, message);
                 return;
             }
         }
@@ -64,38 +64,38 @@ namespace SymeNo
         /// The Post callbacks carry one more int than the matching Pre callbacks, passed through
         /// unchanged; its meaning is not interpreted here.
         /// </summary>
-        public void PostFileTouch(int a, string b, int c)
+        public void PostFileTouch(int id, string file, int status)
         {
             if (m_PostFileTouchDelegate != null)
             {
-                m_PostFileTouchDelegate(a, b, c);
+                m_PostFileTouchDelegate(id, file, status);
                 return;
             }
         }
 
-        public void PreFileTouch(int a, string b)
+        public void PreFileTouch(int id, string file)
         {
             if (m_PreFileTouchDelegate != null)
             {
-                m_PreFileTouchDelegate(a, b);
+                m_PreFileTouchDelegate(id, file);
                 return;
             }
         }
 
-        public void TouchInfo(int a)
+        public void TouchInfo(int count)
         {
             if (m_TouchInfoDelegate != null)
             {
-                m_TouchInfoDelegate(a);
+                m_TouchInfoDelegate(count);
                 return;
             }
         }
 
-        public void DeleteInfo(int a)
+        public void DeleteInfo(int fileCount)
         {
             if (m_DeleteInfoDelegate != null)
             {
-                m_DeleteInfoDelegate(a);
+                m_DeleteInfoDelegate(fileCount);
                 return;
             }
         }
@@ -104,29 +104,29 @@ namespace SymeNo
         /// Arguments are forwarded in the order received, with no checks; null strings or any
         /// double value reach the handler as they arrive.
         /// </summary>
-        public void PreFilePush(int a, string b, string c, double d)
+        public void PreFilePush(int id, string sourceFile, string destFile, double size)
         {
             if (m_PreFilePushDelegate != null)
             {
-                m_PreFilePushDelegate(a, b, c, d);
+                m_PreFilePushDelegate(id, sourceFile, destFile, size);
                 return;
             }
         }
 
-        public void PreFilePull(int a, string b, string c, double d)
+        public void PreFilePull(int id, string sourceFile, string destFile, double size)
         {
             if (m_PreFilePullDelegate != null)
             {
-                m_PreFilePullDelegate(a, b, c, d);
+                m_PreFilePullDelegate(id, sourceFile, destFile, size);
                 return;
             }
         }
 
-        public void PreFileMove(int a, string b, string c, double d)
+        public void PreFileMove(int id, string sourceFile, string destFile, double size)
         {
             if (m_PreFileMoveDelegate != null)
             {
-                m_PreFileMoveDelegate(a, b, c, d);
+                m_PreFileMoveDelegate(id, sourceFile, destFile, size);
                 return;
             }
         }
@@ -135,65 +135,65 @@ namespace SymeNo
         /// Delete has one string fewer than push, pull, move and copy, so its handler types differ
         /// and cannot share a delegate with them.
         /// </summary>
-        public void PreFileDelete(int a, string b, double c)
+        public void PreFileDelete(int id, string filename, double size)
         {
             if (m_PreFileDeleteDelegate != null)
             {
-                m_PreFileDeleteDelegate(a, b, c);
+                m_PreFileDeleteDelegate(id, filename, size);
                 return;
             }
         }
 
-        public void PreFileCopy(int a, string b, string c, double d)
+        public void PreFileCopy(int id, string sourceFile, string destFile, double size)
         {
             if (m_PreFileCopyDelegate != null)
             {
-                m_PreFileCopyDelegate(a, b, c, d);
+                m_PreFileCopyDelegate(id, sourceFile, destFile, size);
                 return;
             }
         }
 
-        public void PostFilePush(int a, string b, string c, double d, int e)
+        public void PostFilePush(int id, string sourceFile, string destFile, double size, int status)
         {
             if (m_PostFilePushDelegate != null)
             {
-                m_PostFilePushDelegate(a, b, c, d, e);
+                m_PostFilePushDelegate(id, sourceFile, destFile, size, status);
                 return;
             }
         }
 
-        public void PostFilePull(int a, string b, string c, double d, int e)
+        public void PostFilePull(int id, string sourceFile, string destFile, double size, int status)
         {
             if (m_PostFilePullDelegate != null)
             {
-                m_PostFilePullDelegate(a, b, c, d, e);
+                m_PostFilePullDelegate(id, sourceFile, destFile, size, status);
                 return;
             }
         }
 
-        public void PostFileMove(int a, string b, string c, double d, int e)
+        public void PostFileMove(int id, string sourceFile, string destFile, double size, int status)
         {
             if (m_PostFileMoveDelegate != null)
             {
-                m_PostFileMoveDelegate(a, b, c, d, e);
+                m_PostFileMoveDelegate(id, sourceFile, destFile, size, status);
                 return;
             }
         }
 
-        public void PostFileDelete(int a, string b, double c, int d)
+        public void PostFileDelete(int id, string filename, double size, int status)
         {
             if (m_PostFileDeleteDelegate != null)
             {
-                m_PostFileDeleteDelegate(a, b, c, d);
+                m_PostFileDeleteDelegate(id, filename, size, status);
                 return;
             }
         }
 
-        public void PostFileCopy(int a, string b, string c, double d, int e)
+        public void PostFileCopy(int id, string sourceFile, string destFile, double size, int status)
         {
             if (m_PostFileCopyDelegate != null)
             {
-                m_PostFileCopyDelegate(a, b, c, d, e);
+                m_PostFileCopyDelegate(id, sourceFile, destFile, size, status);
                 return;
             }
         }
@@ -202,11 +202,11 @@ namespace SymeNo
         /// Progress values pass through as two raw ints; nothing here checks their range or that
         /// they ever reach completion.
         /// </summary>
-        public void FilePushProgress(int a, int b)
+        public void FilePushProgress(int id, int progress)
         {
             if (m_FilePushProgressDelegate != null)
             {
-                m_FilePushProgressDelegate(a, b);
+                m_FilePushProgressDelegate(id, progress);
                 return;
             }
         }
@@ -215,47 +215,47 @@ namespace SymeNo
         /// The Info callbacks take a single int, which is forwarded unchanged like every other
         /// argument.
         /// </summary>
-        public void PushInfo(int a)
+        public void PushInfo(int count)
         {
             if (m_PushInfoDelegate != null)
             {
-                m_PushInfoDelegate(a);
+                m_PushInfoDelegate(count);
                 return;
             }
         }
 
-        public void FilePullProgress(int a, int b)
+        public void FilePullProgress(int id, int progress)
         {
             if (m_FilePullProgressDelegate != null)
             {
-                m_FilePullProgressDelegate(a, b);
+                m_FilePullProgressDelegate(id, progress);
                 return;
             }
         }
 
-        public void PullInfo(int a)
+        public void PullInfo(int count)
         {
             if (m_PullInfoDelegate != null)
             {
-                m_PullInfoDelegate(a);
+                m_PullInfoDelegate(count);
                 return;
             }
         }
 
-        public void MoveInfo(int a)
+        public void MoveInfo(int fileCount)
         {
             if (m_MoveInfoDelegate != null)
             {
-                m_MoveInfoDelegate(a);
+                m_MoveInfoDelegate(fileCount);
                 return;
             }
         }
 
-        public void CopyInfo(int a)
+        public void CopyInfo(int fileCount)
         {
             if (m_CopyInfoDelegate != null)
             {
-                m_CopyInfoDelegate(a);
+                m_CopyInfoDelegate(fileCount);
                 return;
             }
         }
