@@ -3,6 +3,7 @@ Option Explicit On
 Imports Microsoft.VisualBasic.Compatibility
 Imports System
 Imports System.IO
+Imports System.Data.SqlClient
 Imports mshtml.HTMLDocument
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
