@@ -8,7 +8,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' taga's layout table: rows 0-6 hold name, left, top, width, height, font size and style, one
+    ''' RecordLayout's layout table: rows 0-6 hold name, left, top, width, height, font size and style, one
     ''' column a control from column 1 on.
     ''' </summary>
     Dim s_Pos(6, 0) As Object

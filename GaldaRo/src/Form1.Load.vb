@@ -192,9 +192,8 @@ Partial Public Class Form1
             Me.Text = "*" & Me.Text
 
             Dim h1 As Integer
-            Dim closeResult As Short
             h1 = FindWindow(vbNullString, "GaldaRo")
-            If h1 <> 0 Then closeResult = SendMessage(h1, WM_CLOSE, 0, 0)
+            If h1 <> 0 Then SendMessage(h1, WM_CLOSE, 0, 0)
             Me.Text = Mid(Me.Text, 2)
         End If
 
@@ -202,12 +201,12 @@ Partial Public Class Form1
         HelpProvider1.SetShowHelp(Me, True)
 
         ' The client size at load is the base for scaling. For example, if Resize finds a width of
-        ' 800 where xx is 400, it passes a factor of 2.0 to mudar.
-        xx = Me.ClientSize.Width
-        yy = Me.ClientSize.Height
-        taga(Me, xx, yy)
-        Dim divider As String
-        divider = "Please Click On The Browse Button To Select A Directory On The PC"
+        ' 800 where baseWidth is 400, it passes a factor of 2.0 to ScaleControl.
+        baseWidth = Me.ClientSize.Width
+        baseHeight = Me.ClientSize.Height
+        RecordLayout(Me, baseWidth, baseHeight)
+        Dim browsePrompt As String
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The PC"
 Readpcfile:
         Dim PCDir_Data As Object
         ' File number 1 is reused for every settings file, so it is closed before each open. The
@@ -223,14 +222,12 @@ Readpcfile:
         txtPCDir.Text = Replace(PCDir_Data, Chr(34), "")
         FileClose(1)
         If txtPCDir.Text = "" Then
-            txtPCDir.Text = divider
+            txtPCDir.Text = browsePrompt
         End If
 
-        divider = "Please Click On The Browse Button To Select A Directory On The Device"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The Device"
 Readpcdevsplitfile:
         Dim PCDevSplit_Data As Object
-        Dim PCDevSplit_result As String
-        PCDevSplit_result = txtSPVpath.Text
         FileOpen(1, GetPath() & "\SPDir.txt", OpenMode.Input)
         Do While Not EOF(1)
             PCDevSplit_Data = LineInput(1)
@@ -238,10 +235,10 @@ Readpcdevsplitfile:
         Me.txtSPVpath.Text = Replace(PCDevSplit_Data, Chr(34), "")
         FileClose(1)
         If Me.txtSPVpath.Text = "" Then
-            Me.txtSPVpath.Text = divider
+            Me.txtSPVpath.Text = browsePrompt
         End If
 
-        divider = "Please Click On The Browse Button To Select A Directory On The PC"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The PC"
 
 ReadPcdirfile_1:
         Dim PCDir_Data_1 As Object
@@ -255,14 +252,12 @@ ReadPcdirfile_1:
         frmDirectories.DefInstance.txtpcdir1.Text = Replace(PCDir_Data_1, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtpcdir1.Text = "" Then
-            frmDirectories.DefInstance.txtpcdir1.Text = divider
+            frmDirectories.DefInstance.txtpcdir1.Text = browsePrompt
         End If
 
-        divider = "Please Click On The Browse Button To Select A Directory On The Device"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The Device"
 ReadPcDevSplitVdir_1:
         Dim PCDevSplit_Data_1 As Object
-        Dim PCDevSplit_result_1 As String
-        PCDevSplit_result_1 = frmDirectories.DefInstance.txtSPVpath1.Text
 
         FileOpen(1, GetPath() & "\SPDir1.txt", OpenMode.Input)
         Do While Not EOF(1)
@@ -271,11 +266,11 @@ ReadPcDevSplitVdir_1:
         frmDirectories.DefInstance.txtSPVpath1.Text = Replace(PCDevSplit_Data_1, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtSPVpath1.Text = "" Then
-            frmDirectories.DefInstance.txtSPVpath1.Text = divider
+            frmDirectories.DefInstance.txtSPVpath1.Text = browsePrompt
         End If
 
 
-        divider = "Please Click On The Browse Button To Select A Directory On The PC"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The PC"
 ReadPcdirfile_2:
 
         Dim PCDir_Data_2 As Object
@@ -288,14 +283,12 @@ ReadPcdirfile_2:
         frmDirectories.DefInstance.txtPCdir2.Text = Replace(PCDir_Data_2, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtPCdir2.Text = "" Then
-            frmDirectories.DefInstance.txtPCdir2.Text = divider
+            frmDirectories.DefInstance.txtPCdir2.Text = browsePrompt
         End If
 
-        divider = "Please Click On The Browse Button To Select A Directory On The Device"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The Device"
 ReadPcDevSplitVdir_2:
         Dim PCDevSplit_Data_2 As Object
-        Dim PCDevSplit_result_2 As String
-        PCDevSplit_result_2 = frmDirectories.DefInstance.txtSPVpath2.Text
         FileOpen(1, GetPath() & "\SPDir2.txt", OpenMode.Input)
         Do While Not EOF(1)
             PCDevSplit_Data_2 = LineInput(1)
@@ -303,10 +296,10 @@ ReadPcDevSplitVdir_2:
         frmDirectories.DefInstance.txtSPVpath2.Text = Replace(PCDevSplit_Data_2, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtSPVpath2.Text = "" Then
-            frmDirectories.DefInstance.txtSPVpath2.Text = divider
+            frmDirectories.DefInstance.txtSPVpath2.Text = browsePrompt
         End If
 
-        divider = "Please Click On The Browse Button To Select A Directory On The PC"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The PC"
 ReadPcdirfile_3:
         Dim PCDir_Data_3 As Object
         FileClose(1)
@@ -317,15 +310,13 @@ ReadPcdirfile_3:
         frmDirectories.DefInstance.txtPCdir3.Text = Replace(PCDir_Data_3, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtPCdir3.Text = "" Then
-            frmDirectories.DefInstance.txtPCdir3.Text = divider
+            frmDirectories.DefInstance.txtPCdir3.Text = browsePrompt
         End If
 
 
-        divider = "Please Click On The Browse Button To Select A Directory On The Device"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The Device"
 ReadPcDevSplitVdir_3:
         Dim PCDevSplit_Data_3 As Object
-        Dim PCDevSplit_result_3 As String
-        PCDevSplit_result_3 = frmDirectories.DefInstance.txtSPVpath3.Text
 
         FileOpen(1, GetPath() & "\SPDir3.txt", OpenMode.Input)
         Do While Not EOF(1)
@@ -334,10 +325,10 @@ ReadPcDevSplitVdir_3:
         frmDirectories.DefInstance.txtSPVpath3.Text = Replace(PCDevSplit_Data_3, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtSPVpath3.Text = "" Then
-            frmDirectories.DefInstance.txtSPVpath3.Text = divider
+            frmDirectories.DefInstance.txtSPVpath3.Text = browsePrompt
         End If
 
-        divider = "Please Click On The Browse Button To Select A Directory On The PC"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The PC"
 ReadPcdirfile_4:
 
         Dim PCDir_Data_4 As Object
@@ -350,15 +341,13 @@ ReadPcdirfile_4:
         frmDirectories.DefInstance.txtPCdir4.Text = Replace(PCDir_Data_4, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtPCdir4.Text = "" Then
-            frmDirectories.DefInstance.txtPCdir4.Text = divider
+            frmDirectories.DefInstance.txtPCdir4.Text = browsePrompt
         End If
 
 
-        divider = "Please Click On The Browse Button To Select A Directory On The Device"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The Device"
 ReadPcDevSplitVdir_4:
         Dim PCDevSplit_Data_4 As Object
-        Dim PCDevSplit_result_4 As String
-        PCDevSplit_result_4 = frmDirectories.DefInstance.txtSPVpath4.Text
 
         FileOpen(1, GetPath() & "\SPDir4.txt", OpenMode.Input)
         Do While Not EOF(1)
@@ -367,10 +356,10 @@ ReadPcDevSplitVdir_4:
         frmDirectories.DefInstance.txtSPVpath4.Text = Replace(PCDevSplit_Data_4, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtSPVpath4.Text = "" Then
-            frmDirectories.DefInstance.txtSPVpath4.Text = divider
+            frmDirectories.DefInstance.txtSPVpath4.Text = browsePrompt
         End If
 
-        divider = "Please Click On The Browse Button To Select A Directory On The PC"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The PC"
 ReadPcdirfile_5:
         Dim PCDir_Data_5 As Object
         FileClose(1)
@@ -381,14 +370,12 @@ ReadPcdirfile_5:
         frmDirectories.DefInstance.txtPCdir5.Text = Replace(PCDir_Data_5, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtPCdir5.Text = "" Then
-            frmDirectories.DefInstance.txtPCdir5.Text = divider
+            frmDirectories.DefInstance.txtPCdir5.Text = browsePrompt
         End If
 
-        divider = "Please Click On The Browse Button To Select A Directory On The Device"
+        browsePrompt = "Please Click On The Browse Button To Select A Directory On The Device"
 ReadPcDevSplitVdir_5:
         Dim PCDevSplit_Data_5 As Object
-        Dim PCDevSplit_result_5 As String
-        PCDevSplit_result_5 = frmDirectories.DefInstance.txtSPVpath5.Text
         FileOpen(1, GetPath() & "\SPDir5.txt", OpenMode.Input)
         Do While Not EOF(1)
             PCDevSplit_Data_5 = LineInput(1)
@@ -396,19 +383,19 @@ ReadPcDevSplitVdir_5:
         frmDirectories.DefInstance.txtSPVpath5.Text = Replace(PCDevSplit_Data_5, Chr(34), "")
         FileClose(1)
         If frmDirectories.DefInstance.txtSPVpath5.Text = "" Then
-            frmDirectories.DefInstance.txtSPVpath5.Text = divider
+            frmDirectories.DefInstance.txtSPVpath5.Text = browsePrompt
         End If
 
 
 ReadDel:
         Dim Data As Object
-        Dim OpenReg8 As Microsoft.Win32.RegistryKey
+        Dim settingsKey As Microsoft.Win32.RegistryKey
         ' This is the key that GetSetting and SaveSetting use for "RSSYNC". Registry names ignore
         ' case, so "settings" and "Settings" reach the same key.
-        OpenReg8 = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\VB and VBA Program Settings\RSSYNC\settings")
-        If Not OpenReg8 Is Nothing Then
-            Data = OpenReg8.GetValue("Deletion")
-            OpenReg8.Close()
+        settingsKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\VB and VBA Program Settings\RSSYNC\settings")
+        If Not settingsKey Is Nothing Then
+            Data = settingsKey.GetValue("Deletion")
+            settingsKey.Close()
         End If
 
         ' With Option Strict Off, a missing key or value leaves Data as Nothing, which compares
@@ -419,26 +406,24 @@ ReadDel:
             Me.MenuItem5.Checked = True
         End If
         Dim RetVal As String
-        Dim cont, migtime, conttime As String
-        cont = "cont"
-        conttime = "conttime"
+        Dim interval As String
 
 ReadCont:
-        RetVal = GetSetting("RSSYNC", "Settings", cont, "")
+        RetVal = GetSetting("RSSYNC", "Settings", "cont", "")
         ' Any stored value that is not exactly one character, including a missing one, is reset to
         ' "0" and continuous sync stays off.
         If Len(RetVal) <> 1 Then
-            SaveSetting("RSSYNC", "Settings", cont, "0")
+            SaveSetting("RSSYNC", "Settings", "cont", "0")
         ElseIf CDbl(RetVal) = 1 Then
             MenuItem21.Checked = True
             System.Windows.Forms.Application.DoEvents()
-            migtime = GetSetting("RSSYNC", "Settings", conttime, "")
-            SaveSetting("RSSYNC", "Settings", cont, "1")
+            interval = GetSetting("RSSYNC", "Settings", "conttime", "")
+            SaveSetting("RSSYNC", "Settings", "cont", "1")
             AddHandler t3.Elapsed, AddressOf TimerFired
             t3.Enabled = True
             ' The conttime setting is used directly as the timer interval, which is in
             ' milliseconds. For example, 60000 makes TimerFired run once a minute.
-            t3.Interval = CDbl(migtime)
+            t3.Interval = CDbl(interval)
             t3.Start()
 
         End If
@@ -452,22 +437,18 @@ ReadWebDload:
             ElseIf webdloadval = "0" Then
                 Me.chkWebDload.Checked = False
             Else
-                Dim webdload As String
-                webdload = "webdload"
-                SaveSetting("RSSYNC", "Settings", webdload, "0")
+                SaveSetting("RSSYNC", "Settings", "webdload", "0")
             End If
         End If
 
         Dim logfileval As String
-        Dim logfile As String
 ReadLogFile:
         logfileval = GetSetting("RSSYNC", "Settings", "logfile", "")
         ' An empty value is saved as "0", but logfileval stays empty, so neither branch below
         ' runs. The checkbox keeps its designer state until the next start.
         If Len(logfileval) > 0 Then
         Else
-            logfile = "logfile"
-            SaveSetting("RSSYNC", "Settings", logfile, "0")
+            SaveSetting("RSSYNC", "Settings", "logfile", "0")
         End If
         If logfileval = "1" Then
             Me.ChkLogSync.CheckState = System.Windows.Forms.CheckState.Checked
@@ -488,18 +469,14 @@ startme:
         Call RegOpenKey(hkey1, "AutoStartOnConnect", hkey2)
         Call RegQueryValueEx(hkey2, "GaldaRo", 0, REG_SZ, Value1, Len(Value1))
         txtChkBx.Text = Value1
-        Dim A As String
-        Dim E As String
-        A = Microsoft.VisualBasic.Trim(txtChkBx.Text)
         ' Only the last 8 characters are compared, so the stored autostart command counts as ours
         ' when it ends with RSSYNCME, whatever path comes before it.
-        E = Microsoft.VisualBasic.Right(A, 8)
-        If E = "RSSYNCME" Then
+        If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Trim(txtChkBx.Text), 8) = "RSSYNCME" Then
 
-            Me.StartSmart.CheckState = 1
+            Me.StartSmart.CheckState = CheckState.Checked
             Me.MenuItem6.Checked = True
         Else
-            Me.StartSmart.CheckState = 0
+            Me.StartSmart.CheckState = CheckState.Unchecked
             Me.MenuItem6.Checked = False
         End If
         ' A launch whose whole command line is RSSYNCME starts a sync at once. Sync_Click then
@@ -512,20 +489,20 @@ startme:
 
     Private Sub Form1_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Resize
 
-        ' WindowState 1 is Minimized. The window is hidden so that only the tray icon is left.
-        If Me.WindowState = 1 Then
+        ' A minimized window is hidden so that only the tray icon is left.
+        If Me.WindowState = FormWindowState.Minimized Then
             Me.Hide()
         End If
 
         ' A control that fails to rescale is skipped, and the rest are still resized.
         On Error Resume Next
         Dim i As Integer
-        Dim temp1, temp2 As Double
-        temp1 = Me.ClientSize.Width / xx
-        temp2 = Me.ClientSize.Height / yy
+        Dim xScale, yScale As Double
+        xScale = Me.ClientSize.Width / baseWidth
+        yScale = Me.ClientSize.Height / baseHeight
         ' Index 0 of the second dimension is not visited.
         For i = 1 To s_Pos.GetUpperBound(1)
-            mudar(Me, s_Pos(0, i), i, temp1, temp2)
+            ScaleControl(Me, s_Pos(0, i), i, xScale, yScale)
         Next
 
     End Sub

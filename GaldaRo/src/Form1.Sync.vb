@@ -9,72 +9,71 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Records each named control's layout into s_Pos so that mudar can scale it later.
+    ''' Records each named control's layout into s_Pos so that ScaleControl can scale it later.
     ''' </summary>
-    Private Sub taga(ByVal ct As Object, ByVal w As Long, ByVal h As Long)
+    Private Sub RecordLayout(ByVal container As Object, ByVal w As Long, ByVal h As Long)
 
         Dim somectrl As Control
-        Dim b As Integer
-        For Each somectrl In ct.Controls
+        Dim lastColumn As Integer
+        For Each somectrl In container.Controls
 
             ' The first control without a name ends the scan of this container, so later siblings
             ' are not recorded.
             If somectrl.Name = "" Then Exit For
             ' Each control takes the next column after the current upper bound. Rows 0-6 hold
-            ' name, left, top, width, height, font size and style, the order mudar reads back.
-            b = UBound(s_Pos, 2)
-            ReDim Preserve s_Pos(6, b + 1)
-            s_Pos(0, b + 1) = somectrl.Name
-            s_Pos(1, b + 1) = somectrl.Left
-            s_Pos(2, b + 1) = somectrl.Top
-            s_Pos(3, b + 1) = somectrl.Width
-            s_Pos(4, b + 1) = somectrl.Height
-            s_Pos(5, b + 1) = somectrl.Font.Size
-            s_Pos(6, b + 1) = somectrl.Font.Style
-            Dim h5 As Integer
-            h5 = somectrl.Controls.Count
+            ' name, left, top, width, height, font size and style, the order ScaleControl reads
+            ' back.
+            lastColumn = UBound(s_Pos, 2)
+            ReDim Preserve s_Pos(6, lastColumn + 1)
+            s_Pos(0, lastColumn + 1) = somectrl.Name
+            s_Pos(1, lastColumn + 1) = somectrl.Left
+            s_Pos(2, lastColumn + 1) = somectrl.Top
+            s_Pos(3, lastColumn + 1) = somectrl.Width
+            s_Pos(4, lastColumn + 1) = somectrl.Height
+            s_Pos(5, lastColumn + 1) = somectrl.Font.Size
+            s_Pos(6, lastColumn + 1) = somectrl.Font.Style
             ' Containers are walked depth-first, so children are recorded right after their
             ' parent.
-            If h5 > 0 Then taga(somectrl, somectrl.Width, somectrl.Height)
+            If somectrl.Controls.Count > 0 Then RecordLayout(somectrl, somectrl.Width, somectrl.Height)
         Next
 
     End Sub
 
 
     ''' <summary>
-    ''' Searches cm's controls depth-first for the one named s, then rescales it from column n of
-    ''' s_Pos by x across and y down.
+    ''' Searches container's controls depth-first for the one named controlName, then rescales it
+    ''' from that column of s_Pos by x across and y down.
     ''' </summary>
-    Private Sub mudar(ByVal cm As Object, ByVal s As String, ByVal n As Integer, ByVal x As Double, ByVal y As Double)
+    Private Sub ScaleControl(ByVal container As Object, ByVal controlName As String, ByVal column As Integer, ByVal x As Double, ByVal y As Double)
 
         Dim ctrl As Control
-        For Each ctrl In cm.controls
+        For Each ctrl In container.controls
 
-            If ctrl.Name = s Then
+            If ctrl.Name = controlName Then
 
                 ' Stored geometry is scaled per axis, so a stored Left of 100 with x = 1.5 gives
                 ' 150.
-                ctrl.Left = CDbl(s_Pos(1, n)) * x
-                ctrl.Top = CDbl(s_Pos(2, n)) * y
-                ctrl.Width = CDbl(s_Pos(3, n)) * x
-                ctrl.Height = CDbl(s_Pos(4, n)) * y
+                ctrl.Left = CDbl(s_Pos(1, column)) * x
+                ctrl.Top = CDbl(s_Pos(2, column)) * y
+                ctrl.Width = CDbl(s_Pos(3, column)) * x
+                ctrl.Height = CDbl(s_Pos(4, column)) * y
                 ' The font follows the smaller factor so text fits both ways. A stored size of 10
                 ' with x = 1.5 and y = 1.2 gives 12.
                 If x < y Then
-                    ctrl.Font = New Font(ctrl.Font.Name, CDbl(s_Pos(5, n)) * x)
+                    ctrl.Font = New Font(ctrl.Font.Name, CDbl(s_Pos(5, column)) * x)
                 Else
-                    ctrl.Font = New Font(ctrl.Font.Name, CDbl(s_Pos(5, n)) * y)
+                    ctrl.Font = New Font(ctrl.Font.Name, CDbl(s_Pos(5, column)) * y)
                 End If
                 ' The new Font above drops the style, so the saved style is put back on top of the
                 ' scaled size.
-                ctrl.Font = New Font(ctrl.Font, CInt(s_Pos(6, n)))
+                ctrl.Font = New Font(ctrl.Font, CInt(s_Pos(6, column)))
 
                 ' This ends only the current level, and callers further up keep scanning their
                 ' remaining controls.
                 Exit Sub
             Else
 
-                mudar(ctrl, s, n, x, y)
+                ScaleControl(ctrl, controlName, column, x, y)
 
             End If
         Next
@@ -95,10 +94,10 @@ Partial Public Class Form1
         menuitemcount = GetMenuItemCount([sysmenu])
 
         ' Remove Close.
-        RemoveMenu(sysmenu, menuitemcount - 1, 1026)
+        RemoveMenu(sysmenu, menuitemcount - 1, MF_BYPOSITION Or MF_DISABLED)
         ' Close is the last item of the standard system menu, with a separator above it. The last
         ' index is removed first, so count - 2 still names an existing item when it is removed.
-        RemoveMenu(sysmenu, menuitemcount - 2, 1026)
+        RemoveMenu(sysmenu, menuitemcount - 2, MF_BYPOSITION Or MF_DISABLED)
         ' Force the form to redraw itself.
         DrawMenuBar([hwnd])
     End Sub
@@ -112,9 +111,6 @@ Partial Public Class Form1
         ' One handler: each one added would run the sync once more at every tick.
         RemoveHandler t3.Elapsed, AddressOf TimerFired
         AddHandler t3.Elapsed, New ElapsedEventHandler(AddressOf TimerFired)
-
-        Dim interval1 As String
-        interval1 = "conttime"
 
         ' With MenuItem21 checked, a missing device gives no message box, and t3 is left as it is.
         If TalleraCETPx1.InitializeConnection = False Then
@@ -252,7 +248,7 @@ Partial Public Class Form1
                         Try
                             Dim sFrom As String
                             Dim sTo As String
-                            Dim sVar As String
+                            Dim devicePattern As String
 
                             sFrom = txtSPVpath.Text
                             sTo = txtPCDir.Text
@@ -261,9 +257,9 @@ Partial Public Class Form1
                             ' A device root already ends in a separator, so "\" becomes "\*.*"
                             ' while "\Data" becomes "\Data\*.*".
                             If sFrom = "\" Then
-                                sVar = sFrom & "*.*"
+                                devicePattern = sFrom & "*.*"
                             Else
-                                sVar = sFrom + "\*.*"
+                                devicePattern = sFrom + "\*.*"
                             End If
 
                             Application.DoEvents()
@@ -275,7 +271,7 @@ Partial Public Class Form1
 
                             ' Device to PC runs before PC to device. Any False return is logged as
                             ' nothing to copy.
-                            If TalleraCETPx1.PullFileEx(sVar, sTo, "/s /d /e") Then
+                            If TalleraCETPx1.PullFileEx(devicePattern, sTo, "/s /d /e") Then
                                 Application.DoEvents()
                                 List1.Items.Add("File Sync From Device Completed Successfully.")
                                 Label2.Text = "File Sync From Device Completed Successfully."
@@ -343,12 +339,12 @@ Partial Public Class Form1
 
                         WriteAfterSPV("SP1After.txt", "spdir.txt", "SPDIR1After.txt")
 
-                        Dim ok1 As Object
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox1", "0")
+                        Dim checkBoxValue As Object
+                        checkBoxValue = GetSetting("RSSYNC", "Settings", "CheckBox1", "0")
 
                         ' A value of "0" means the pair is active. SyncFunc skips a pair stored as
                         ' "1".
-                        If ok1 = 0 Then
+                        If checkBoxValue = 0 Then
                             Call ClearFile("PC2After.txt")
                             Call ClearFile("PCDIR2Before.txt")
 
@@ -361,9 +357,9 @@ Partial Public Class Form1
                             Call WriteAfterSPV("SP2After.txt", "spdir1.txt", "SPDIR2After.txt")
 
                         End If
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox2", "0")
+                        checkBoxValue = GetSetting("RSSYNC", "Settings", "CheckBox2", "0")
 
-                        If ok1 = 0 Then
+                        If checkBoxValue = 0 Then
                             Call ClearFile("PC3After.txt")
                             Call ClearFile("PCDIR3Before.txt")
 
@@ -376,9 +372,9 @@ Partial Public Class Form1
                             Call WriteAfterSPV("SP3After.txt", "spdir2.txt", "SPDIR3After.txt")
 
                         End If
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox3", "0")
+                        checkBoxValue = GetSetting("RSSYNC", "Settings", "CheckBox3", "0")
 
-                        If ok1 = 0 Then
+                        If checkBoxValue = 0 Then
                             Call ClearFile("PC4After.txt")
                             Call ClearFile("PCDIR4Before.txt")
 
@@ -392,9 +388,9 @@ Partial Public Class Form1
 
                         End If
 
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox4", "0")
+                        checkBoxValue = GetSetting("RSSYNC", "Settings", "CheckBox4", "0")
 
-                        If ok1 = 0 Then
+                        If checkBoxValue = 0 Then
                             Call ClearFile("PC5After.txt")
                             Call ClearFile("PCDIR5Before.txt")
 
@@ -407,9 +403,9 @@ Partial Public Class Form1
                             Call WriteAfterSPV("SP5After.txt", "spdir4.txt", "SPDIR5After.txt")
 
                         End If
-                        ok1 = GetSetting("RSSYNC", "Settings", "CheckBox5", "0")
+                        checkBoxValue = GetSetting("RSSYNC", "Settings", "CheckBox5", "0")
 
-                        If ok1 = 0 Then
+                        If checkBoxValue = 0 Then
                             ' Windows file names ignore case, so "PC6after.txt" is the same file
                             ' as "PC6After.txt" written below.
                             Call ClearFile("PC6after.txt")
@@ -469,7 +465,7 @@ Partial Public Class Form1
             If MenuItem21.Checked = True Then
                 t3.Stop()
                 Dim strValue1 As String
-                strValue1 = GetSetting("RSSYNC", "Settings", interval1, "")
+                strValue1 = GetSetting("RSSYNC", "Settings", "conttime", "")
 
                 ' conttime holds milliseconds, so "60000" repeats the run every minute. An empty
                 ' or non-numeric value makes CDbl throw.
@@ -508,20 +504,20 @@ Partial Public Class Form1
         Do Until EOF(1)
             sPathDestSource = LineInput(1)
         Loop
-        Dim Temp1 As String
+        Dim pcFolder As String
         ' Quotes are stripped, so a stored line "C:\Data" in quotes becomes C:\Data.
-        Temp1 = Replace(sPathDestSource, Chr(34), Nothing)
+        pcFolder = Replace(sPathDestSource, Chr(34), Nothing)
         FileClose(1)
         Application.DoEvents()
 
-        Dim Temp2 As String
+        Dim deviceFolder As String
 
         FileClose(1)
         FileOpen(1, VB6.GetPath() & "\" & SPdirTextFile, OpenMode.Input, OpenAccess.Default, OpenShare.Default)
         Do Until EOF(1)
             sPathDestTarget = LineInput(1)
         Loop
-        Temp2 = Replace(sPathDestTarget, Chr(34), Nothing)
+        deviceFolder = Replace(sPathDestTarget, Chr(34), Nothing)
         FileClose(1)
 
         'check if the key exists....
@@ -539,13 +535,13 @@ Partial Public Class Form1
 
             End If
         End If
-        If Temp1 = "Please Click On The Browse Button To Select A Directory On The PC" Then
+        If pcFolder = "Please Click On The Browse Button To Select A Directory On The PC" Then
 
         Else
-            If Temp2 = "\Temp" Then
+            If deviceFolder = "\Temp" Then
                 GoTo checktemp
             End If
-            If Temp2 = "Please Click On The Browse Button To Select A Directory On The Device" Then
+            If deviceFolder = "Please Click On The Browse Button To Select A Directory On The Device" Then
 
                 GoTo checktemp
             End If
@@ -564,7 +560,7 @@ Partial Public Class Form1
             Application.DoEvents()
 
             ' Device to PC runs first, then PC to device, with the same flags as pair 1.
-            If TalleraCETPx1.PullFileEx(Temp2 & "\*.*", Temp1, "/s /d /e") Then
+            If TalleraCETPx1.PullFileEx(deviceFolder & "\*.*", pcFolder, "/s /d /e") Then
                 Application.DoEvents()
                 List1.Items.Add("File Sync From Device Completed Successfully.")
                 Label2.Text = "File Sync From Device Completed Successfully."
@@ -576,7 +572,7 @@ Partial Public Class Form1
             List1.Items.Add("")
 
             Application.DoEvents()
-            If TalleraCETPx1.PushFileEx(Temp1 & "\*.*", Temp2, "/s /d /e") Then
+            If TalleraCETPx1.PushFileEx(pcFolder & "\*.*", deviceFolder, "/s /d /e") Then
                 Application.DoEvents()
                 List1.Items.Add("File Sync To Device Completed Successfully.")
                 Label3.Text = "File Sync To Device Completed Successfully."
@@ -621,32 +617,28 @@ checktemp:
 
         Dim Files As Object
 
-        Dim SubDirectories As Object
+        Dim typeList As Object
         Dim FileCount As Object
-        Dim SearchText1 As String = TxtSPVDirString
-        Dim LineOUT As String
         Dim SubDirOut As String
 
-        If TalleraCETPx1.GetFileListEx(TxtSPVDirString & "\*.*", Files, SubDirectories, FileCount, "/S") Then
+        If TalleraCETPx1.GetFileListEx(TxtSPVDirString & "\*.*", Files, typeList, FileCount, "/S") Then
 
-            Dim xx As Integer
-            ' Files and SubDirectories are read in step by the same index, for FileCount entries.
-            For xx = 0 To FileCount - 1
+            Dim index As Integer
+            ' Files and typeList are read in step by the same index, for FileCount entries.
+            For index = 0 To FileCount - 1
 
 
-                If SubDirectories(xx) = 1 Then
-                    LineOUT = Files(xx)
-                    SubDirOut = BelowRoot(LineOUT, SearchText1)
+                If typeList(index) = 1 Then
+                    SubDirOut = BelowRoot(Files(index), TxtSPVDirString)
                     Call Writeme(SPVtxtFileBefore, SubDirOut)
                     ThirdListBoxToClear.Items.Add(SubDirOut)
-                ElseIf SubDirectories(xx) = 0 Then
-                    LineOUT = Files(xx)
-                    SubDirOut = BelowRoot(LineOUT, SearchText1)
+                ElseIf typeList(index) = 0 Then
+                    SubDirOut = BelowRoot(Files(index), TxtSPVDirString)
                     DirectoryListbox1ForSPV.Items.Add(SubDirOut)
 
                 End If
 
-            Next xx
+            Next index
         End If
     End Function
 

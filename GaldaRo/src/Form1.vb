@@ -171,10 +171,10 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' In VB.NET both xx and yy are Long (64-bit), because the type applies to every name in the
+    ''' In VB.NET both baseWidth and baseHeight are Long (64-bit), because the type applies to every name in the
     ''' list.
     ''' </summary>
-    Dim xx, yy As Long
+    Dim baseWidth, baseHeight As Long
     ' the following are for the registry:
     Private Declare Function RegQueryValueEx Lib "advapi32.dll" Alias "RegQueryValueExA" (ByVal hKey As Integer, ByVal lpValueName As String, ByVal lpReserved As Integer, ByRef lpType As Integer, ByVal lpData As String, ByRef lpcbData As Integer) As Integer
     ''' <summary>
