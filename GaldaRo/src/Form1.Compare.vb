@@ -27,16 +27,13 @@ Partial Public Class Form1
             ' GetSetting reads the per-user VB settings area under RSSYNC\Settings and returns ""
             ' when the key is missing.
             linetoread = GetSetting("RSSYNC", "Settings", RegKeyToReadForCheckBoxValues, "")
-            Dim checkboxvalue As Object
             ' "1" skips this pair entirely, and the cursor is restored before leaving. Any value
             ' other than "1" or "0", including the empty default, still runs the comparison, but
             ' without the header lines.
             If linetoread = "1" Then
-                checkboxvalue = "1"
                 Me.Cursor = Cursors.Default
                 Exit Function
             ElseIf linetoread = "0" Then
-                checkboxvalue = "0"
 
                 ' The second argument is an image index into the ListView's image list.
                 List1.Items.Add("Comparing Directory Status For: " & TxtPCDir & " and " & TxtSPVDirString, 8)
@@ -89,7 +86,6 @@ Partial Public Class Form1
             Application.DoEvents()
             DirectoryListbox1ForSPV.Items.Clear()
 
-            Dim autosync As New Object
             Application.DoEvents()
             GetCompareList(TxtSPVDirString, SPVtxtFileBefore, ThirdListBoxToClear, DirectoryListbox1ForSPV)
             Application.DoEvents()
@@ -97,17 +93,14 @@ Partial Public Class Form1
             PCfileReadBefore = FileToArray(Application.StartupPath + "\" + PCtxtFileBefore)
 
             For Each line As String In PCfileReadBefore
-                Dim line2 As String
-                line2 = line
-
-                Dim colorreplace As String
+                Dim relativePath As String
                 ' Stripping the root leaves paths relative to it, so PC and device lists can be
                 ' matched entry by entry. For example, "C:\Sync\a.txt" under "C:\Sync" becomes
                 ' "\a.txt".
-                colorreplace = line2.Replace(TxtPCDir, "")
+                relativePath = line.Replace(TxtPCDir, "")
 
 
-                FirstListBoxToClear.Items.Add(colorreplace)
+                FirstListBoxToClear.Items.Add(relativePath)
             Next
 
             Application.DoEvents()
@@ -127,10 +120,7 @@ Partial Public Class Form1
 
             For Each line5 As String In arraySrchSPVdirAfter
 
-                Dim line6 As String
-                line6 = line5
-
-                DirectoryListbox2ForSPV.Items.Add(line6)
+                DirectoryListbox2ForSPV.Items.Add(line5)
 
             Next
 
@@ -144,10 +134,7 @@ Partial Public Class Form1
 
             For Each line7 As String In ArraysrchPCdirAfter
 
-                Dim line8 As String
-                line8 = line7
-
-                DirectoryListbox2ForPC.Items.Add(line8)
+                DirectoryListbox2ForPC.Items.Add(line7)
 
 
             Next
@@ -158,13 +145,10 @@ Partial Public Class Form1
 
             For Each line3 As String In PCFileReadAfter
 
-                Dim line4 As String
-                line4 = line3
+                Dim relativePath As String
+                relativePath = line3.Replace(TxtPCDir, "")
 
-                Dim colorreplace As String
-                colorreplace = line4.Replace(TxtPCDir, "")
-
-                SecondListBoxToClear.Items.Add(colorreplace)
+                SecondListBoxToClear.Items.Add(relativePath)
 
             Next
 
@@ -174,13 +158,10 @@ Partial Public Class Form1
 
             For Each line1 As String In SPVFileReadAfter
 
-                Dim line2 As String
-                line2 = line1
+                Dim relativePath As String
+                relativePath = BelowRoot(line1, TxtSPVDirString)
 
-                Dim colorreplace As String
-                colorreplace = BelowRoot(line2, TxtSPVDirString)
-
-                FourthListBoxToClear.Items.Add(colorreplace)
+                FourthListBoxToClear.Items.Add(relativePath)
 
             Next
 
@@ -292,15 +273,15 @@ Partial Public Class Form1
 
         Application.DoEvents()
 
-        Dim InsertAt As Integer
+        Dim foundAt As Integer
 
         Dim onefoundings As String
 
         For Each onefoundings In FirstListSPV.Items
 
-            InsertAt = SecondListSPV.Items.IndexOf(onefoundings)
+            foundAt = SecondListSPV.Items.IndexOf(onefoundings)
 
-            If InsertAt <> -1 Then
+            If foundAt <> -1 Then
 
                 SecondListSPV.Items.RemoveAt(SecondListSPV.Items.IndexOf(onefoundings))
 
@@ -318,14 +299,14 @@ Partial Public Class Form1
 
         'note this is PC to compare!
 
-        Dim InsertAt As Integer
+        Dim foundAt As Integer
 
         Dim onefoundings As String
 
         For Each onefoundings In FirstListPC.Items
-            InsertAt = SecondListPC.Items.IndexOf(onefoundings)
+            foundAt = SecondListPC.Items.IndexOf(onefoundings)
 
-            If InsertAt <> -1 Then
+            If foundAt <> -1 Then
                 SecondListPC.Items.RemoveAt(SecondListPC.Items.IndexOf(onefoundings))
 
             End If
@@ -340,15 +321,15 @@ Partial Public Class Form1
 
         Application.DoEvents()
 
-        Dim InsertAt As Integer
+        Dim foundAt As Integer
 
         Dim onefoundings As String
 
         For Each onefoundings In FirstListSPV.Items
 
-            InsertAt = SecondListSPV.Items.IndexOf(onefoundings)
+            foundAt = SecondListSPV.Items.IndexOf(onefoundings)
 
-            If InsertAt <> -1 Then
+            If foundAt <> -1 Then
 
                 SecondListSPV.Items.RemoveAt(SecondListSPV.Items.IndexOf(onefoundings))
 
@@ -364,15 +345,15 @@ Partial Public Class Form1
 
         Application.DoEvents()
 
-        Dim InsertAt As Integer
+        Dim foundAt As Integer
 
         Dim onefoundings As String
 
         For Each onefoundings In FirstListPC.Items
 
-            InsertAt = SecondListPC.Items.IndexOf(onefoundings)
+            foundAt = SecondListPC.Items.IndexOf(onefoundings)
 
-            If InsertAt <> -1 Then
+            If foundAt <> -1 Then
 
                 SecondListPC.Items.RemoveAt(SecondListPC.Items.IndexOf(onefoundings))
 
@@ -393,7 +374,6 @@ Partial Public Class Form1
 
             Application.DoEvents()
 
-            Dim fileNameOut As String
             Dim arraySrchPCdir2 As ArrayList
             Dim fileToSave As System.IO.StreamWriter
             Dim pathOut As String
@@ -402,10 +382,9 @@ Partial Public Class Form1
             Application.DoEvents()
 
             pathOut = System.Windows.Forms.Application.StartupPath + "\"
-            fileNameOut = FileToWriteTo
             ' This writer appends, so the file keeps its earlier contents unless they were emptied
             ' elsewhere.
-            fileToSave = New System.IO.StreamWriter(pathOut + fileNameOut, True)
+            fileToSave = New System.IO.StreamWriter(pathOut + FileToWriteTo, True)
             arraySrchPCdir2 = New ArrayList
 
             FindFiles(arraySrchPCdir2, dirtowrite, "*.*", True)
@@ -435,7 +414,6 @@ Partial Public Class Form1
         If dirtowrite = "Please Click On The Browse Button To Select A Directory On The PC" Then
 
         Else
-            Dim fileNameOut As String
             Dim arraySrchPCdir2 As ArrayList
             Dim fileToSave As System.IO.StreamWriter
             Dim pathOut As String
@@ -444,9 +422,8 @@ Partial Public Class Form1
             ClearFile(FileToWriteTo)
 
             pathOut = System.Windows.Forms.Application.StartupPath + "\"
-            fileNameOut = FileToWriteTo
             ' This writer overwrites, so the before file holds only the current listing.
-            fileToSave = New System.IO.StreamWriter(pathOut + fileNameOut, False)
+            fileToSave = New System.IO.StreamWriter(pathOut + FileToWriteTo, False)
             arraySrchPCdir2 = New ArrayList
 
             FindFiles(arraySrchPCdir2, dirtowrite, "*.*", True)
@@ -509,8 +486,6 @@ Partial Public Class Form1
 
                 Dim finding As String
 
-                Dim DeletePCfile As String
-
                 For RowIndex As Integer = 0 To LSTPC.Items.Count - 1
 
                     finding = CStr(LSTPC.Items.Item(RowIndex))
@@ -519,9 +494,7 @@ Partial Public Class Form1
                     ' passed over without a log line.
                     If File.Exists(CurrentPCdirPath & finding) Then
 
-                        DeletePCfile = CurrentPCdirPath & finding
-
-                        RecycleBin.Recycle(DeletePCfile)
+                        RecycleBin.Recycle(CurrentPCdirPath & finding)
 
                         List1.Items.Add("File Deletion Synchronized For: " & CurrentPCdirPath & finding, 11)
 
@@ -579,7 +552,7 @@ Partial Public Class Form1
         If MenuItem5.Checked = True Then
 
             Application.DoEvents()
-            Dim LSTSPVDirFinding, LSTPCDirFindings2, LSTPCDirFindings As String
+            Dim LSTSPVDirFinding, LSTPCDirFindings As String
 
             For RowIndexSPVDir As Integer = 0 To LSTSPV.Items.Count - 1
 
@@ -587,14 +560,12 @@ Partial Public Class Form1
 
                 ' The entries are already relative to the device root (WriteAfterSPV), so the
                 ' root is not taken off again.
-                LSTPCDirFindings2 = LSTSPVDirFinding
-
                 ' An empty entry would name the PC root itself. Skipping it keeps the whole PC
                 ' source folder from being removed.
-                If LSTPCDirFindings2 = "" Then
+                If LSTSPVDirFinding = "" Then
                 Else
                     ' Example: PC root "C:\Sync" plus remainder "\Old" gives "C:\Sync\Old".
-                    LSTPCDirFindings = CurrentPCDirPath + LSTPCDirFindings2
+                    LSTPCDirFindings = CurrentPCDirPath + LSTSPVDirFinding
 
 
                     Application.DoEvents()
@@ -609,13 +580,13 @@ Partial Public Class Form1
                             List1.Items.Add("Directory Deletion Synchronized For: " & LSTPCDirFindings, 11)
                             List1.Items.Add("")
 
-                            Dim filecounttemp As String
+                            Dim fileEntry As String
                             For RowIndex As Integer = 0 To FileListBox.Items.Count - 1
 
-                                filecounttemp = CStr(FileListBox.Items.Item(RowIndex))
+                                fileEntry = CStr(FileListBox.Items.Item(RowIndex))
 
 
-                                If filecounttemp.StartsWith(LSTPCDirFindings2 & "\") Then
+                                If fileEntry.StartsWith(LSTSPVDirFinding & "\") Then
                                     List1.Items.Add("File Deletion Synchronized For: " & CurrentPCDirPath & FileListBox.Items.Item(RowIndex), 11)
                                     List1.Items.Add("")
 
@@ -650,13 +621,11 @@ Partial Public Class Form1
         ClearFile(SPVFileToWriteTO)
 
 
-        Dim folderProperties As Object
-        Dim fileProperties As Object
-        Dim fileSize As Long
-        Dim rootfolderright As String
-        Dim FolderName As Object
-        Dim fnarray As Object
-        Dim fnstring As String
+        Dim fileCount As Object
+        Dim fileList As Object
+        Dim index As Long
+        Dim typeList As Object
+        Dim relativePath As String
         Dim Readmeline2 As Object
         Dim dirtoread3 As String
 
@@ -680,23 +649,21 @@ Partial Public Class Form1
         Else
 
             Application.DoEvents()
-            ' folderProperties is the entry count. Entries flagged 1 go to the file
+            ' fileCount is the entry count. Entries flagged 1 go to the file
             ' list with their full device path; entries flagged 0 go to the directory list
             ' relative to the root.
-            If TalleraCETPx1.GetFileListEx(dirtoread3 + "\" + "*.*", fileProperties, FolderName, folderProperties, "/s") = True Then
-                For fileSize = 0 To folderProperties - 1
+            If TalleraCETPx1.GetFileListEx(dirtoread3 + "\" + "*.*", fileList, typeList, fileCount, "/s") = True Then
+                For index = 0 To fileCount - 1
 
-                    If FolderName(fileSize) = 1 Then
-                        Writeme(SPVFileToWriteTO, fileProperties(fileSize))
-                    ElseIf FolderName(fileSize) = 0 Then
+                    If typeList(index) = 1 Then
+                        Writeme(SPVFileToWriteTO, fileList(index))
+                    ElseIf typeList(index) = 0 Then
 
-                        rootfolderright = fileProperties(fileSize)
                         ' Example: root "\My Documents" and entry "\My Documents\Work" give
                         ' "\Work".
-                        fnstring = BelowRoot(rootfolderright, dirtoread3)
+                        relativePath = BelowRoot(fileList(index), dirtoread3)
 
-                        fnarray = fnstring
-                        Dim CurrentChar As String = Microsoft.VisualBasic.Right(fnarray, 1)
+                        Dim CurrentChar As String = Microsoft.VisualBasic.Right(relativePath, 1)
 
 
                         ' A relative path ending in a backslash is left out of the directory list.
@@ -704,7 +671,7 @@ Partial Public Class Form1
 
                         Else
 
-                            Writeme(SPVDirAfterFile, fnstring)
+                            Writeme(SPVDirAfterFile, relativePath)
 
                         End If
 
