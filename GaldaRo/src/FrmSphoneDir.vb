@@ -67,27 +67,22 @@ Friend Class frmSphoneDir
 	
 	Private Sub cmdBrowseSphone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBrowseSphone.Click
 		Dim i As Integer
-		Dim DirList As Object
-		Dim FileList As Object
-		Dim DirCount As Object
-		Dim CurrentDir, FiledAttrib As String
+		Dim fileList As Object
+		Dim typeList As Object
+		Dim fileCount As Object
 		Try
             ' retrieve list of files on Smartphone device
-            ' get current directory
             Me.Cursor = Cursors.WaitCursor
-            CurrentDir = Replace(lstFiles.Text, "\\", "\")
-            FiledAttrib = "*.*"
-            CurrentDir = Replace(FiledAttrib, "\\", "\")
             lstFiles.Items.Clear()
             List1.Items.Clear()
-            If TalleraCETPx1.GetFileList(FiledAttrib, DirList, FileList, DirCount) = True Then
-                ' Only entries whose FileList value is 0 are listed.
-                For i = 0 To DirCount - 1
-                    'UPGRADE_WARNING: Couldn't resolve default property of object FileList(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
-                    If FileList(i) = 0 Then
-                        'UPGRADE_WARNING: Couldn't resolve default property of object DirList(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
-                        lstFiles.Items.Add(DirList(i))
-                        List1.Items.Add(DirList(i), 0)
+            If TalleraCETPx1.GetFileList("*.*", fileList, typeList, fileCount) = True Then
+                ' Only entries whose typeList value is 0 are listed.
+                For i = 0 To fileCount - 1
+                    'UPGRADE_WARNING: Couldn't resolve default property of object typeList(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
+                    If typeList(i) = 0 Then
+                        'UPGRADE_WARNING: Couldn't resolve default property of object fileList(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
+                        lstFiles.Items.Add(fileList(i))
+                        List1.Items.Add(fileList(i), 0)
 
                     End If
                 Next
@@ -122,16 +117,16 @@ Friend Class frmSphoneDir
     End Sub
 
 	Private Sub lstFiles_doubleclick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFiles.DoubleClick
-		Dim DirList As Object
-		Dim FileList As Object
+		Dim fileList As Object
+		Dim typeList As Object
         Me.Cursor = Cursors.WaitCursor
         Me.cmdUp.Enabled = True
 
 		Dim i As Integer
-		Dim CurrentDir, fn As String
-		Dim val2Tmp As Object
+		Dim CurrentDir As String
+		Dim savedPath As Object
         Dim frmForm1 As Form1 = Me.Owner
-        Dim DirCount As Object
+        Dim fileCount As Object
         CurrentDir = Replace(lstFiles.Text, "\\", "\")
         txtSphonePath.Text = Replace(CurrentDir, "\\", "\")
         frmForm1.txtSPVpath.Text = txtSphonePath.Text
@@ -140,11 +135,11 @@ Friend Class frmSphoneDir
         CurrentDir = Replace(txtSphonePath.Text, "\\", "\")
 		lstFiles.Items.Clear()
 		' txtSphonePath has no trailing backslash here, so one is added before the pattern.
-		If TalleraCETPx1.GetFileList(CurrentDir & "\*.*", DirList, FileList, DirCount) = True Then
-            For i = 0 To DirCount - 1
-                'UPGRADE_WARNING: Couldn't resolve default property of object FileList(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
-                If FileList(i) = 0 Then
-                    lstFiles.Items.Add(DirList(i))
+		If TalleraCETPx1.GetFileList(CurrentDir & "\*.*", fileList, typeList, fileCount) = True Then
+            For i = 0 To fileCount - 1
+                'UPGRADE_WARNING: Couldn't resolve default property of object typeList(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
+                If typeList(i) = 0 Then
+                    lstFiles.Items.Add(fileList(i))
                 End If
             Next
         Else
@@ -153,9 +148,9 @@ Friend Class frmSphoneDir
         End If
 		' File number 1 is reused below, so it is released first in case it is still open.
 		FileClose(1)
-		val2Tmp = txtSphonePath.Text
-		'UPGRADE_WARNING: Couldn't resolve default property of object val2Tmp. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
-		frmForm1.txtSPVpath.Text = val2Tmp
+		savedPath = txtSphonePath.Text
+		'UPGRADE_WARNING: Couldn't resolve default property of object savedPath. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
+		frmForm1.txtSPVpath.Text = savedPath
 		' Output mode truncates the file, so it holds only the latest path.
 		FileOpen(1, Compatibility.VB6.Support.GetPath & "\SPDir.txt", OpenMode.Output)
 		WriteLine(1, frmForm1.txtSPVpath.Text)
@@ -163,39 +158,38 @@ Friend Class frmSphoneDir
 		FileOpen(1, Compatibility.VB6.Support.GetPath & "\SPDir.txt", OpenMode.Input)
 		' WriteLine stores the path quoted and Input reads it back without the quotes. The owner
 		' ends up with the value as read from the file.
-		Input(1, val2Tmp)
+		Input(1, savedPath)
 		FileClose(1)
-		frmForm1.txtSPVpath.Text = val2Tmp
+		frmForm1.txtSPVpath.Text = savedPath
         Me.Cursor = Cursors.Default
     End Sub
 
 
 	Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
-		Dim DirList As Object
-		Dim FileList As Object
+		Dim fileList As Object
+		Dim typeList As Object
         Me.Cursor = Cursors.WaitCursor
 
 		Dim i As Integer
-		Dim ind, pos, val1Tmp As Object
-		Dim val1 As String
-		Dim CurrentDir, strUser As String
+		Dim ind, pos As Object
+		Dim parentPath As String
+		Dim CurrentDir, currentPath As String
         Dim frmForm1 As Form1 = Me.Owner
-        Dim DirCount As Object
-        strUser = txtSphonePath.Text
+        Dim fileCount As Object
+        currentPath = txtSphonePath.Text
         ' Keeps everything up to and including the last backslash. "\A\B" gives "\A\", "\A" gives
         ' "\", and a path with no backslash gives "".
-        ind = InStrRev(strUser, "\")
-        val1 = VB.Left(strUser, ind)
-        txtSphonePath.Text = val1
+        ind = InStrRev(currentPath, "\")
+        parentPath = VB.Left(currentPath, ind)
+        txtSphonePath.Text = parentPath
         frmForm1.txtSPVpath.Text = txtSphonePath.Text
 		List1.Items.Clear()
-		CurrentDir = val1
-		CurrentDir = Replace(val1, "\\", "\")
-		' val1 already ends in a backslash, so no extra one is added.
-		If TalleraCETPx1.GetFileList(CurrentDir & "*.*", DirList, FileList, DirCount) = True Then
-            For i = 0 To DirCount - 1
-                If FileList(i) = 0 Then
-                    List1.Items.Add(DirList(i), 0)
+		CurrentDir = Replace(parentPath, "\\", "\")
+		' parentPath already ends in a backslash, so no extra one is added.
+		If TalleraCETPx1.GetFileList(CurrentDir & "*.*", fileList, typeList, fileCount) = True Then
+            For i = 0 To fileCount - 1
+                If typeList(i) = 0 Then
+                    List1.Items.Add(fileList(i), 0)
                 End If
             Next i
         Else
@@ -209,35 +203,29 @@ Friend Class frmSphoneDir
 			Me.cmdUp.Enabled = False
 		Else 
 			Me.cmdUp.Enabled = True
-			val1Tmp = val1
 			' Drops the trailing backslash so the path matches the double-click form. "\A\"
 			' becomes "\A".
-			pos = Len(val1Tmp)
-			pos = pos - 1
+			pos = Len(parentPath) - 1
 			'UPGRADE_WARNING: Couldn't resolve default property of object pos. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
-			txtSphonePath.Text = VB.Left(val1, pos)
-			frmForm1.txtSPVpath.Text = VB.Left(val1, pos)
+			txtSphonePath.Text = VB.Left(parentPath, pos)
+			frmForm1.txtSPVpath.Text = VB.Left(parentPath, pos)
         End If
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub frmSphoneDir_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Cancel goes Boolean to Short and back, so True stays True and closing is not cancelled
-        ' here.
-        Dim Cancel As Short = eventArgs.Cancel
-        eventArgs.Cancel = Cancel
     End Sub
 
     Private Sub List1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles List1.DoubleClick
-        Dim DirList As Object
-        Dim FileList As Object
+        Dim fileList As Object
+        Dim typeList As Object
         Me.Cursor = Cursors.WaitCursor
         Me.cmdUp.Enabled = True
         Dim i As Integer
         Dim CurrentDir, fn As String
-        Dim val2Tmp As Object
+        Dim savedPath As Object
         Dim frmForm1 As Form1 = Me.Owner
-        Dim DirCount As Object
+        Dim fileCount As Object
         ' Needs a focused item; this handler has no Try around the lookup.
         Dim itemText As Object = List1.FocusedItem.Text
         fn = Replace(itemText, "\\", "\")
@@ -247,10 +235,10 @@ Friend Class frmSphoneDir
 
         CurrentDir = Replace(txtSphonePath.Text, "\\", "\")
         List1.Items.Clear()
-        If TalleraCETPx1.GetFileList(CurrentDir & "\*.*", DirList, FileList, DirCount) = True Then
-            For i = 0 To DirCount - 1
-                If FileList(i) = 0 Then
-                    List1.Items.Add(DirList(i), 0)
+        If TalleraCETPx1.GetFileList(CurrentDir & "\*.*", fileList, typeList, fileCount) = True Then
+            For i = 0 To fileCount - 1
+                If typeList(i) = 0 Then
+                    List1.Items.Add(fileList(i), 0)
                 End If
             Next
         Else
@@ -258,16 +246,16 @@ Friend Class frmSphoneDir
             List1.Items.Add("Make sure device is properly connected.")
         End If
         FileClose(1)
-        val2Tmp = txtSphonePath.Text
-        'UPGRADE_WARNING: Couldn't resolve default property of object val2Tmp. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
-        frmForm1.txtSPVpath.Text = val2Tmp
+        savedPath = txtSphonePath.Text
+        'UPGRADE_WARNING: Couldn't resolve default property of object savedPath. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-A8B2-2EC21AE2ECD9"'
+        frmForm1.txtSPVpath.Text = savedPath
         FileOpen(1, Compatibility.VB6.Support.GetPath & "\SPDir.txt", OpenMode.Output)
         WriteLine(1, frmForm1.txtSPVpath.Text)
         FileClose(1)
         FileOpen(1, Compatibility.VB6.Support.GetPath & "\SPDir.txt", OpenMode.Input)
-        Input(1, val2Tmp)
+        Input(1, savedPath)
         FileClose(1)
-        frmForm1.txtSPVpath.Text = val2Tmp
+        frmForm1.txtSPVpath.Text = savedPath
         Me.Cursor = Cursors.Default
     End Sub
 

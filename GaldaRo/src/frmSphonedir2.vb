@@ -49,29 +49,20 @@ Friend Class frmSphonedir2
     End Sub
 
     Private Sub cmdBrowseSphone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBrowseSphone.Click
-        Dim Lastword As Object
+        Dim fileCount As Object
         Dim filenames As Object
         Dim attribs As Object
         Dim i As Integer
-        Dim mysphone As String
-        Dim Turnto2 As String
-        Dim mysphone2 As String
 
         Try
             Me.Cursor = Cursors.WaitCursor
             'set cursor
-            mysphone = Replace(lstFiles.Text, "\\", "\")
-
-            Turnto2 = "*.*"
-
-            mysphone2 = Replace(Turnto2, "\\", "\")
-
             lstFiles.Items.Clear()
 
-            If TalleraCETPx1.GetFileList(Turnto2, filenames, attribs, Lastword) Then
+            If TalleraCETPx1.GetFileList("*.*", filenames, attribs, fileCount) Then
                 'For loop to get plain file names into the list
-                For i = 0 To Lastword - 1
-                    ' Only entries whose attribute value is 0 are listed. When Lastword is 0 the
+                For i = 0 To fileCount - 1
+                    ' Only entries whose attribute value is 0 are listed. When fileCount is 0 the
                     ' list stays empty.
                     If attribs(i) = 0 Then
                         lstFiles.Items.Add(filenames(i), 0)
@@ -108,20 +99,19 @@ Friend Class frmSphonedir2
 
     Private Sub lstFiles_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFiles.DoubleClick
 
-        Dim Lastword As Object
+        Dim fileCount As Object
         Dim filenames As Object
         Dim attribs As Object
         Dim i As Integer
-        Dim mysphone As String
+        Dim selectedPath As String
         Dim CURRENT_FILESPEC As String
-        Dim retval As Object
         Dim savedpath As Object
 
         Me.Cursor = Cursors.WaitCursor
         cmdUp.Enabled = True
 
-        mysphone = Replace(lstFiles.FocusedItem.Text, "\\", "\")
-        txtSphonePath.Text = Replace(mysphone, "\\", "\")
+        selectedPath = Replace(lstFiles.FocusedItem.Text, "\\", "\")
+        txtSphonePath.Text = Replace(selectedPath, "\\", "\")
 
         frmDirectories.DefInstance.txtSPVpath1.Text = txtSphonePath.Text
 
@@ -132,9 +122,9 @@ Friend Class frmSphonedir2
 
 
         ' The focused item's text becomes the whole path, so the spec is that text plus "\*.*".
-        If TalleraCETPx1.GetFileList(CURRENT_FILESPEC & "\*.*", filenames, attribs, Lastword) Then
+        If TalleraCETPx1.GetFileList(CURRENT_FILESPEC & "\*.*", filenames, attribs, fileCount) Then
             'For loop to get plain file names into the list
-            For i = 0 To Lastword - 1
+            For i = 0 To fileCount - 1
                 If attribs(i) = 0 Then
                     lstFiles.Items.Add(filenames(i), 0)
                 End If
@@ -149,8 +139,7 @@ Friend Class frmSphonedir2
         ' Closes file number 1 first so the FileOpen below does not fail if that number is still
         ' open.
         FileClose(1)
-        retval = txtSphonePath.Text
-        frmDirectories.DefInstance.txtSPVpath1.Text = retval
+        frmDirectories.DefInstance.txtSPVpath1.Text = txtSphonePath.Text
 
         ' WriteLine stores the path as a quoted string, so Input reads it back whole even if it
         ' holds commas.
@@ -172,42 +161,38 @@ Friend Class frmSphonedir2
     Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
 
         'DO ACTUAL UP TO PARENT DIRECTORY COMMAND
-        Dim Lastword As Object
+        Dim fileCount As Object
         Dim filenames As Object
         Dim attribs As Object
         Dim i As Integer
         Dim CURRENT_FILESPEC As String
-        Dim ary1 As String
-        Dim MyLen As Object
-        Dim va1 As Object
-        Dim va2 As Object
-        Dim mystring As String
-        Dim mysphone As Object
+        Dim parentPath As String
+        Dim lastSlash As Object
+        Dim parentLength As Object
+        Dim currentPath As String
 
         Me.Cursor = Cursors.WaitCursor
 
-        mystring = txtSphonePath.Text
+        currentPath = txtSphonePath.Text
 
 
-        va1 = InStrRev(mystring, "\")
+        lastSlash = InStrRev(currentPath, "\")
 
-        ' Keeps everything up to and including the last backslash. For "\Storage\Docs", va1 is 9,
-        ' ary1 is "\Storage\" and the listing spec is "\Storage\*.*". With no backslash, ary1 is
-        ' "" and the spec is "*.*".
-        ary1 = Microsoft.VisualBasic.Left(mystring, va1)
-        txtSphonePath.Text = (ary1)
+        ' Keeps everything up to and including the last backslash. For "\Storage\Docs", lastSlash is
+        ' 9, parentPath is "\Storage\" and the listing spec is "\Storage\*.*". With no backslash,
+        ' parentPath is "" and the spec is "*.*".
+        parentPath = Microsoft.VisualBasic.Left(currentPath, lastSlash)
+        txtSphonePath.Text = (parentPath)
         frmDirectories.DefInstance.txtSPVpath1.Text = txtSphonePath.Text
 
         lstFiles.Items.Clear()
 
-        CURRENT_FILESPEC = ary1
-
-        CURRENT_FILESPEC = Replace(ary1, "\\", "\")
+        CURRENT_FILESPEC = Replace(parentPath, "\\", "\")
 
 
-        If TalleraCETPx1.GetFileList(CURRENT_FILESPEC & "*.*", filenames, attribs, Lastword) Then
+        If TalleraCETPx1.GetFileList(CURRENT_FILESPEC & "*.*", filenames, attribs, fileCount) Then
             'For loop to get plain file names into the list
-            For i = 0 To Lastword - 1
+            For i = 0 To fileCount - 1
                 If attribs(i) = 0 Then
                     lstFiles.Items.Add(filenames(i), 0)
                 End If
@@ -227,16 +212,12 @@ Friend Class frmSphonedir2
         Else
             cmdUp.Enabled = True
 
-            mysphone = ary1
-
-            MyLen = Len(mysphone)
-
-            va2 = MyLen - 1
+            parentLength = Len(parentPath) - 1
 
             ' Drops the trailing backslash for display. Len("\Storage\") is 9, so Left(..., 8)
             ' gives "\Storage".
-            txtSphonePath.Text = Microsoft.VisualBasic.Left(ary1, va2)
-            frmDirectories.DefInstance.txtSPVpath1.Text = Microsoft.VisualBasic.Left(ary1, va2)
+            txtSphonePath.Text = Microsoft.VisualBasic.Left(parentPath, parentLength)
+            frmDirectories.DefInstance.txtSPVpath1.Text = Microsoft.VisualBasic.Left(parentPath, parentLength)
         End If
 
 
@@ -256,10 +237,8 @@ Friend Class frmSphonedir2
     End Sub
 
     Private Sub frmSphonedir2_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Cancel As Short = eventArgs.Cancel
-        ' Re-enables the directories window on every close. Cancel is passed through unchanged.
+        ' Re-enables the directories window on every close.
         frmDirectories.DefInstance.Enabled = True
-        eventArgs.Cancel = Cancel
     End Sub
 
     Private Sub txtSphonePath_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSphonePath.TextChanged

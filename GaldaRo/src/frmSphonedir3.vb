@@ -49,30 +49,18 @@ Friend Class frmSphonedir3
     End Sub
     Private Sub cmdBrowseSphone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBrowseSphone.Click
         Dim filecount As Object
-        Dim SubDirCount As Object
         Dim I As Integer
         Dim FILELIST As Object
-        Dim FILESPECs As String
 
         Dim FILEINFO As Object
-        Dim SphonePath As String
-        Dim strMessage As String
-
-        Dim dirViewString As String
 
         Try
 
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
-            dirViewString = Replace(lstFiles.Text, "\\", "\")
-
-            FILESPECs = "*.*"
-
-            strMessage = Replace(FILESPECs, "\\", "\")
-
             lstFiles.Items.Clear()
 
-            If TalleraCETPx1.GetFileList(FILESPECs, FILELIST, FILEINFO, filecount) Then
+            If TalleraCETPx1.GetFileList("*.*", FILELIST, FILEINFO, filecount) Then
                 For I = 0 To filecount - 1
                     If FILEINFO(I) = 0 Then
 
@@ -135,16 +123,10 @@ Friend Class frmSphonedir3
     End Sub
     Private Sub lstFiles_doubleclick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFiles.DoubleClick
         Dim filecount As Object
-        Dim SubDirCount As Object
         Dim I As Integer
-        Dim DirNamewspace As String
-        Dim WithSpaces As String
+        Dim folderPath As String
         Dim FILELIST As Object
-        Dim FILESPECs As String
         Dim FILEINFO As Object
-        Dim SphonePath As String
-        Dim strMessage As String
-        Dim strFilePath As String
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         cmdUp.Enabled = True
         Dim dirViewString As String
@@ -154,11 +136,11 @@ Friend Class frmSphonedir3
         txtSphonePath.Text = Replace(dirViewString, "\\", "\")
         frmDirectories.DefInstance.txtSPVpath2.Text = txtSphonePath.Text
 
-        WithSpaces = Replace(txtSphonePath.Text, "\\", "\")
+        folderPath = Replace(txtSphonePath.Text, "\\", "\")
 
         lstFiles.Items.Clear()
 
-        If TalleraCETPx1.GetFileList((WithSpaces & "\*.*"), FILELIST, FILEINFO, filecount) Then
+        If TalleraCETPx1.GetFileList((folderPath & "\*.*"), FILELIST, FILEINFO, filecount) Then
             For I = 0 To filecount - 1
                 If FILEINFO(I) = 0 Then
 
@@ -176,9 +158,7 @@ Friend Class frmSphonedir3
 
         FileClose(1)
 
-        strFilePath = txtSphonePath.Text
-
-        frmDirectories.DefInstance.txtSPVpath2.Text = strFilePath
+        frmDirectories.DefInstance.txtSPVpath2.Text = txtSphonePath.Text
 
         ' The path is saved to SPDir2.txt in the application folder, overwriting it. WriteLine
         ' puts the string in quotes, and Input reads it back without them.
@@ -199,33 +179,27 @@ Friend Class frmSphonedir3
     Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Dim filecount As Object
-        Dim SubDirCount As Object
         Dim I As Integer
-        Dim T1 As Object
-        Dim T2 As Object
-        Dim T3 As Object
-        Dim ParentDir As Object
+        Dim lastSlash As Object
+        Dim parentLength As Object
         Dim NewDir As String
         Dim FILEINFO As Object
         Dim SphonePath As String
         Dim FILELIST As Object
         Dim FILESPECs As String
-        Dim strMessage As String
 
         SphonePath = txtSphonePath.Text
 
-        ' T1 is the position of the last backslash, or 0 if there is none. For "\My
-        ' Documents\Sync", T1 = 14 and NewDir = "\My Documents\".
-        T1 = InStrRev(SphonePath, "\")
-        NewDir = Strings.Left(SphonePath, T1)
+        ' lastSlash is the position of the last backslash, or 0 if there is none. For "\My
+        ' Documents\Sync", lastSlash = 14 and NewDir = "\My Documents\".
+        lastSlash = InStrRev(SphonePath, "\")
+        NewDir = Strings.Left(SphonePath, lastSlash)
 
         txtSphonePath.Text = NewDir
 
         frmDirectories.DefInstance.txtSPVpath2.Text = txtSphonePath.Text
 
         lstFiles.Items.Clear()
-
-        FILESPECs = NewDir
 
         FILESPECs = Replace(NewDir, "\\", "\")
 
@@ -260,12 +234,10 @@ Friend Class frmSphonedir3
 
             ' This drops the trailing backslash for display. "\My Documents\" (length 14) becomes
             ' "\My Documents" (13 characters).
-            T2 = NewDir
-            T3 = Len(T2)
-            T2 = T3 - 1
+            parentLength = Len(NewDir) - 1
 
-            txtSphonePath.Text = Strings.Left(NewDir, T2)
-            frmDirectories.DefInstance.txtSPVpath2.Text = Strings.Left(NewDir, T2)
+            txtSphonePath.Text = Strings.Left(NewDir, parentLength)
+            frmDirectories.DefInstance.txtSPVpath2.Text = Strings.Left(NewDir, parentLength)
 
         End If
 
@@ -273,11 +245,8 @@ Friend Class frmSphonedir3
 
     End Sub
     Private Sub frmSphonedir3_Closing(ByVal eventSender As Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Cancel is passed through unchanged, so closing is never blocked here. frmDirectories is
-        ' re-enabled on every close, whether by Save And Close or the close box.
-        Dim Cancel As Short = eventArgs.Cancel
+        ' frmDirectories is re-enabled on every close, whether by Save And Close or the close box.
         frmDirectories.DefInstance.Enabled = True
-        eventArgs.Cancel = Cancel
     End Sub
 
     ''' <summary>

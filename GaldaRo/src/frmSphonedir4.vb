@@ -39,23 +39,18 @@ Friend Class frmSphonedir4
     Private Sub frmSphonedir4_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
     End Sub
     Private Sub cmdBrowseSphone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBrowseSphone.Click
-        Dim var As Object
-        Dim nFile, file As String
-        Dim FL, Att As Object
+        Dim fileCount As Object
+        Dim fileList, typeList As Object
         Dim x As Integer
-        Dim ss As String
         Try
             Cursor = System.Windows.Forms.Cursors.WaitCursor
-            nFile = Replace(lstFiles.Text, "\\", "\")
-            file = "*.*"
-            ss = VB.Replace(file, "\\", "\")
             lstFiles.Items.Clear()
-            ' The extra parentheses pass a copy of the pattern. FL, Att and var come back filled,
-            ' and var holds the entry count. Only entries whose attribute is 0 are listed.
-            If TalleraCETPx1.GetFileList((file), FL, Att, var) Then
-                For x = 0 To var - 1
-                    If Att(x) = 0 Then
-                        lstFiles.Items.Add(FL(x), 0)
+            ' fileList, typeList and fileCount come back filled, and fileCount holds the entry
+            ' count. Only entries whose type is 0 are listed.
+            If TalleraCETPx1.GetFileList("*.*", fileList, typeList, fileCount) Then
+                For x = 0 To fileCount - 1
+                    If typeList(x) = 0 Then
+                        lstFiles.Items.Add(fileList(x), 0)
                     End If
                 Next x
             Else
@@ -82,21 +77,22 @@ Friend Class frmSphonedir4
     Private Sub lstFiles_doubleclick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFiles.DoubleClick
         Cursor = System.Windows.Forms.Cursors.WaitCursor
         cmdUp.Enabled = True
-        Dim var As Object
-        Dim FL As Object
+        Dim fileCount As Object
+        Dim savedPath As Object
+        Dim fileList As Object
         Dim x As Integer
-        Dim nFile As String
-        Dim zFile As String
-        Dim zAtt As Object
-        nFile = Replace(lstFiles.FocusedItem.Text, "\\", "\")
-        txtSphonePath.Text = Replace(nFile, "\\", "\")
+        Dim selectedPath As String
+        Dim folderPath As String
+        Dim typeList As Object
+        selectedPath = Replace(lstFiles.FocusedItem.Text, "\\", "\")
+        txtSphonePath.Text = Replace(selectedPath, "\\", "\")
         frmDirectories.DefInstance.txtSPVpath3.Text = txtSphonePath.Text
-        zFile = Replace(txtSphonePath.Text, "\\", "\")
+        folderPath = Replace(txtSphonePath.Text, "\\", "\")
         lstFiles.Items.Clear()
-        If TalleraCETPx1.GetFileList((zFile & "\*.*"), FL, zAtt, var) Then
-            For x = 0 To var - 1
-                If zAtt(x) = 0 Then
-                    lstFiles.Items.Add(FL(x), 0)
+        If TalleraCETPx1.GetFileList((folderPath & "\*.*"), fileList, typeList, fileCount) Then
+            For x = 0 To fileCount - 1
+                If typeList(x) = 0 Then
+                    lstFiles.Items.Add(fileList(x), 0)
                 End If
             Next x
         Else
@@ -105,73 +101,65 @@ Friend Class frmSphonedir4
         End If
         ' Frees file number 1 in case it is still open, so the FileOpen below can use it.
         FileClose(1)
-        var = txtSphonePath.Text
-        frmDirectories.DefInstance.txtSPVpath3.Text = var
+        frmDirectories.DefInstance.txtSPVpath3.Text = txtSphonePath.Text
         ' WriteLine stores the path as a quoted string and Input strips the quotes, so the text
         ' read back matches what was written.
         FileOpen(1, VB6.GetPath & "\SPDir3.txt", OpenMode.Output)
         WriteLine(1, frmDirectories.DefInstance.txtSPVpath3.Text)
         FileClose(1)
         FileOpen(1, VB6.GetPath & "\SPDir3.txt", OpenMode.Input)
-        Input(1, var)
+        Input(1, savedPath)
         FileClose(1)
-        frmDirectories.DefInstance.txtSPVpath3.Text = var
+        frmDirectories.DefInstance.txtSPVpath3.Text = savedPath
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
     Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
         Cursor = System.Windows.Forms.Cursors.WaitCursor
-        Dim var, n, str1, str2 As Object
-        Dim ope, leo, tro As Object
-        Dim FL As Object
+        Dim typeList, fileCount, parentLength, currentPath As Object
+        Dim lastSlash As Object
+        Dim fileList As Object
         Dim x As Integer
-        Dim zFile As String
-        Dim st As String
-        str2 = txtSphonePath.Text
+        Dim folderPath As String
+        Dim parentPath As String
+        currentPath = txtSphonePath.Text
         ' For example, "\Storage\Data" gives 9, and Left keeps "\Storage\". The trailing backslash
         ' lets "*.*" be appended directly. With no backslash the result is "" and Up is disabled.
-        ope = InStrRev(str2, "\")
-        st = VB.Left(str2, ope)
-        txtSphonePath.Text = st
+        lastSlash = InStrRev(currentPath, "\")
+        parentPath = VB.Left(currentPath, lastSlash)
+        txtSphonePath.Text = parentPath
         frmDirectories.DefInstance.txtSPVpath3.Text = txtSphonePath.Text
         lstFiles.Items.Clear()
-        zFile = st
-        zFile = Replace(st, "\\", "\")
-        If TalleraCETPx1.GetFileList((zFile & "*.*"), FL, var, n) Then
-            For x = 0 To n - 1
-                If var(x) = 0 Then
-                    lstFiles.Items.Add(FL(x), 0)
+        folderPath = Replace(parentPath, "\\", "\")
+        If TalleraCETPx1.GetFileList((folderPath & "*.*"), fileList, typeList, fileCount) Then
+            For x = 0 To fileCount - 1
+                If typeList(x) = 0 Then
+                    lstFiles.Items.Add(fileList(x), 0)
                 End If
             Next x
         Else
             lstFiles.Items.Add("Unable to Get File List.")
             lstFiles.Items.Add("Make sure device is properly connected.")
         End If
-        ' The text still equals st here, so a root of "\" or an empty path ends navigation.
+        ' The text still equals parentPath here, so a root of "\" or an empty path ends navigation.
         If txtSphonePath.Text = "\" Then
             cmdUp.Enabled = False
         ElseIf txtSphonePath.Text = "" Then
             cmdUp.Enabled = False
         Else
             cmdUp.Enabled = True
-            tro = st
-            leo = Len(tro)
-            str1 = leo - 1
+            parentLength = Len(parentPath) - 1
             ' Drops the trailing backslash, so "\Storage\" becomes "\Storage" and matches the form
             ' used when opening a folder.
-            str2 = VB.Left(st, str1)
-            txtSphonePath.Text = str2
-            frmDirectories.DefInstance.txtSPVpath3.Text = VB.Left(st, str1)
+            txtSphonePath.Text = VB.Left(parentPath, parentLength)
+            frmDirectories.DefInstance.txtSPVpath3.Text = VB.Left(parentPath, parentLength)
         End If
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
     Private Sub frmSphonedir4_Closing(ByVal eventSender As Object, ByVal eventArgs As CancelEventArgs) Handles MyBase.Closing
-        ' Cancel is passed through unchanged. The only effect is to re-enable the settings form on
-        ' every close.
-        Dim Cancel As Short = IIf(eventArgs.Cancel, 1, 0)
+        ' Re-enables the settings form on every close.
         frmDirectories.DefInstance.Enabled = True
-        eventArgs.Cancel = Cancel <> 0
     End Sub
 
     Private Sub txtSphonePath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSphonePath.TextChanged

@@ -69,22 +69,16 @@ Friend Class frmSphonedir5
 	
 	Private Sub cmdBrowseSphone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBrowseSphone.Click
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        Dim pretemppath2 As String
-        Dim temppath2 As String
-        Dim path As String
         Dim FileList As Object
-        Dim FolderList As Object
-        Dim FilesInDir As Object
+        Dim fileCount As Object
+        Dim typeList As Object
         Try
-            pretemppath2 = Replace(lstFiles.Text, "\\", "\")
-            path = "*.*"
-            temppath2 = Replace(path, "\\", "\")
             lstFiles.Items.Clear()
-            If TalleraCETPx1.GetFileList(path, FileList, FilesInDir, FolderList) Then
+            If TalleraCETPx1.GetFileList("*.*", FileList, typeList, fileCount) Then
                 Dim i As Integer
-                ' Only entries whose FilesInDir value is 0 are listed.
-                For i = 0 To FolderList - 1
-                    If FilesInDir(i) = 0 Then
+                ' Only entries whose typeList value is 0 are listed.
+                For i = 0 To fileCount - 1
+                    If typeList(i) = 0 Then
                         lstFiles.Items.Add(FileList(i))
                     End If
                 Next i
@@ -114,25 +108,24 @@ Friend Class frmSphonedir5
     Private Sub lstFiles_doubleclick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFiles.DoubleClick
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         cmdUp.Enabled = True
-        Dim pretemppath2 As String
-        Dim temppath2 As String
+        Dim selectedPath As String
         Dim path As String
         Dim FileList As Object
-        Dim FolderList As Object
-        Dim FilesInDir As Object
-        Dim t As String
+        Dim fileCount As Object
+        Dim typeList As Object
+        Dim savedPath As String
         ' The focused item's text replaces the path outright rather than being appended to it.
-        pretemppath2 = Replace(lstFiles.FocusedItem.Text, "\\", "\")
-        txtSphonePath.Text = Replace(pretemppath2, "\\", "\")
+        selectedPath = Replace(lstFiles.FocusedItem.Text, "\\", "\")
+        txtSphonePath.Text = Replace(selectedPath, "\\", "\")
         frmDirectories.DefInstance.
         txtSPVpath4.Text = txtSphonePath.Text
         path = Replace(txtSphonePath.Text, "\\", "\")
         lstFiles.Items.Clear()
         ' The path has no trailing backslash here, so one is added before the wildcard.
-        If TalleraCETPx1.GetFileList(path & "\" & "*.*", FileList, FilesInDir, FolderList) Then
+        If TalleraCETPx1.GetFileList(path & "\" & "*.*", FileList, typeList, fileCount) Then
             Dim i As Integer
-            For i = 0 To FolderList - 1
-                If FilesInDir(i) = 0 Then
+            For i = 0 To fileCount - 1
+                If typeList(i) = 0 Then
                     lstFiles.Items.Add(FileList(i))
                 End If
             Next i
@@ -142,44 +135,41 @@ Friend Class frmSphonedir5
         End If
         ' File number 1 is released first in case it was left open.
         FileClose(1)
-        t = txtSphonePath.Text
-        frmDirectories.DefInstance.txtSPVpath4.Text = t
+        frmDirectories.DefInstance.txtSPVpath4.Text = txtSphonePath.Text
         ' The path is written quoted by WriteLine and read back by Input, which strips the quotes.
         FileOpen(1, VB6.GetPath & "\SPDir4.txt", OpenMode.Output)
         WriteLine(1, frmDirectories.DefInstance.txtSPVpath4.Text)
         FileClose(1)
         FileOpen(1, VB6.GetPath & "\SPDir4.txt", OpenMode.Input)
-        Input(1, t)
+        Input(1, savedPath)
         FileClose(1)
-        frmDirectories.DefInstance.txtSPVpath4.Text = t
+        frmDirectories.DefInstance.txtSPVpath4.Text = savedPath
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 	
 	Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-        Dim lastpath, pretemppath2 As String
-        Dim temppath2 As String
+        Dim lastpath As String
         Dim path As String
         Dim FileList As Object
-        Dim FolderList As Object
-        Dim FilesInDir As Object
-        Dim w, j, k, h As Object
-        Dim g As String
+        Dim fileCount As Object
+        Dim typeList As Object
+        Dim lastSlash, parentLength As Object
+        Dim parentPath As String
         lastpath = txtSphonePath.Text
-        ' For "\Storage\Docs", w = 9 and g = "\Storage\", and the listing uses "\Storage\*.*".
-        w = InStrRev(lastpath, "\")
-        g = VB.Left(lastpath, w)
-        txtSphonePath.Text = g
+        ' For "\Storage\Docs", lastSlash = 9 and parentPath = "\Storage\", and the listing uses
+        ' "\Storage\*.*".
+        lastSlash = InStrRev(lastpath, "\")
+        parentPath = VB.Left(lastpath, lastSlash)
+        txtSphonePath.Text = parentPath
         frmDirectories.DefInstance.
         txtSPVpath4.Text = txtSphonePath.Text
         lstFiles.Items.Clear()
-        pretemppath2 = g
-        temppath2 = Replace(g, "\\", "\")
-        path = temppath2
-        If TalleraCETPx1.GetFileList(path & "*.*", FileList, FilesInDir, FolderList) Then
+        path = Replace(parentPath, "\\", "\")
+        If TalleraCETPx1.GetFileList(path & "*.*", FileList, typeList, fileCount) Then
             Dim i As Integer
-            For i = 0 To FolderList - 1
-                If FilesInDir(i) = 0 Then
+            For i = 0 To fileCount - 1
+                If typeList(i) = 0 Then
                     lstFiles.Items.Add(FileList(i))
                 End If
             Next i
@@ -194,29 +184,24 @@ Friend Class frmSphonedir5
             cmdUp.Enabled = False
         Else
             cmdUp.Enabled = True
-            h = g
-            j = Len(h)
-            k = j - 1
+            parentLength = Len(parentPath) - 1
             ' Drops the trailing backslash, so "\Storage\" becomes "\Storage", the same form the
             ' double-click handler builds on.
-            txtSphonePath.Text = VB.Left(g, k)
+            txtSphonePath.Text = VB.Left(parentPath, parentLength)
             frmDirectories.DefInstance.
-            txtSPVpath4.Text = VB.Left(g, k)
+            txtSPVpath4.Text = VB.Left(parentPath, parentLength)
         End If
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 	
 	Private Sub frmSphonedir5_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Cancel As Boolean = eventArgs.Cancel
-        ' Re-enables the directories window; the Cancel value passes through unchanged.
+        ' Re-enables the directories window.
         frmDirectories.DefInstance.Enabled = True
-        eventArgs.Cancel = Cancel
 	End Sub
 	
 	Private Sub txtSphonePath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSphonePath.TextChanged
         ' The owner must be a frmDirectories form, since every edit of the path is mirrored into
         ' it.
-        Dim Frm As System.Windows.Forms.Form = Me.Owner
-        CType(Frm, frmDirectories).txtSPVpath4.Text = Me.txtSphonePath.Text
+        CType(Me.Owner, frmDirectories).txtSPVpath4.Text = Me.txtSphonePath.Text
     End Sub
 End Class

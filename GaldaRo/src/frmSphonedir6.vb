@@ -47,21 +47,16 @@ Friend Class frmSphonedir6
 #End Region
 
     Private Sub cmdBrowseSphone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBrowseSphone.Click
-        Dim File As String
         Dim FileCount As Object
         Dim x As Integer
-        Dim Sphonepath As String
         Dim FileNameList As Object
         Dim FileAttrList As Object
 
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            Sphonepath = Replace(lstFiles.Text, "\\", "\")
-            File = "*.*"
-            Sphonepath = Replace(File, "\\", "\")
             lstFiles.Items.Clear()
-            If TalleraCETPx1.GetFileList(File, FileNameList, FileAttrList, FileCount) Then
+            If TalleraCETPx1.GetFileList("*.*", FileNameList, FileAttrList, FileCount) Then
                 ' When FileCount is 0 the loop body never runs, so the list stays empty without
                 ' any message.
                 For x = 0 To FileCount - 1
@@ -107,23 +102,23 @@ Friend Class frmSphonedir6
 
     Private Sub lstFiles_doubleclick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFiles.DoubleClick
 
-        Dim File As String
+        Dim folderPath As String
         Dim FileCount As Object
-        Dim Sphonepath As String
+        Dim selectedPath As String
         Dim FileNameList As Object
         Dim FileAttrList As Object
         Dim x As Integer
         Me.Cursor = Cursors.WaitCursor
         cmdUp.Enabled = True
 
-        Sphonepath = Replace(lstFiles.FocusedItem.Text, "\\", "\")
-        txtSphonePath.Text = Replace(Sphonepath, "\\", "\")
+        selectedPath = Replace(lstFiles.FocusedItem.Text, "\\", "\")
+        txtSphonePath.Text = Replace(selectedPath, "\\", "\")
         frmDirectories.DefInstance.txtSPVpath5.Text = txtSphonePath.Text()
-        File = Replace(txtSphonePath.Text, "\\", "\")
+        folderPath = Replace(txtSphonePath.Text, "\\", "\")
         lstFiles.Items.Clear()
         ' The opened path has no trailing backslash, so "\*.*" is appended. For example,
         ' "\Storage" lists "\Storage\*.*".
-        If TalleraCETPx1.GetFileList(File & "\*.*", FileNameList, FileAttrList, FileCount) Then
+        If TalleraCETPx1.GetFileList(folderPath & "\*.*", FileNameList, FileAttrList, FileCount) Then
             For x = 0 To FileCount - 1
                 If FileAttrList(x) = 0 Then
                     lstFiles.Items.Add(CStr(FileNameList(x)), 0)
@@ -135,9 +130,7 @@ Friend Class frmSphonedir6
         End If
         FileClose(1)
 
-        Dim Udir As Object
-        Udir = txtSphonePath.Text()
-        frmDirectories.DefInstance.txtSPVpath5.Text = Udir
+        frmDirectories.DefInstance.txtSPVpath5.Text = txtSphonePath.Text()
 
         ' WriteLine stores the string in quotes and Input strips them again. Reading the value
         ' back means the settings form shows exactly what SPDir5.txt holds.
@@ -146,39 +139,37 @@ Friend Class frmSphonedir6
         FileClose(1)
 
         FileOpen(1, VB6.GetPath & "\SPDir5.txt", OpenMode.Input)
-        Dim lineout As Object
-        Input(1, lineout)
+        Dim savedPath As Object
+        Input(1, savedPath)
         FileClose(1)
-        frmDirectories.DefInstance.txtSPVpath5.Text = CStr(lineout)
+        frmDirectories.DefInstance.txtSPVpath5.Text = CStr(savedPath)
 
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
-        Dim File As String
+        Dim folderPath As String
         Dim FileCount As Object
-        Dim Sphonepath As String
         Dim FileNameList As Object
         Dim FileAttrList As Object
         Dim x As Integer
-        Dim Left_Sphone As String
-        Dim rev_Renamed, len_Renamed, lenSidx2 As Object
+        Dim parentPath As String
+        Dim lastSlash, parentLength As Object
         Me.Cursor = Cursors.WaitCursor
-        Dim S As String
-        S = txtSphonePath.Text()
+        Dim currentPath As String
+        currentPath = txtSphonePath.Text()
         ' InStrRev finds the last backslash, and Left keeps the text up to and including it. For
         ' example, "\Storage\Data" gives 9 and "\Storage\". With no backslash it gives 0 and an
         ' empty string.
-        rev_Renamed = InStrRev(S, "\", -1, CompareMethod.Binary)
-        Left_Sphone = Strings.Left(S, CInt(rev_Renamed))
-        txtSphonePath.Text = Left_Sphone
+        lastSlash = InStrRev(currentPath, "\", -1, CompareMethod.Binary)
+        parentPath = Strings.Left(currentPath, CInt(lastSlash))
+        txtSphonePath.Text = parentPath
         frmDirectories.DefInstance.txtSPVpath5.Text = txtSphonePath.Text
         lstFiles.Items.Clear()
-        File = Left_Sphone
-        File = Replace(Left_Sphone, "\\", "\")
-        ' Left_Sphone already ends in a backslash, so only "*.*" is appended here. For example,
+        folderPath = Replace(parentPath, "\\", "\")
+        ' parentPath already ends in a backslash, so only "*.*" is appended here. For example,
         ' "\Storage\" lists "\Storage\*.*".
-        If TalleraCETPx1.GetFileList(File & "*.*", FileNameList, FileAttrList, FileCount) Then
+        If TalleraCETPx1.GetFileList(folderPath & "*.*", FileNameList, FileAttrList, FileCount) Then
             For x = 0 To FileCount - 1
                 If FileAttrList(x) = 0 Then
                     lstFiles.Items.Add(CStr(FileNameList(x)), 0)
@@ -199,21 +190,17 @@ Friend Class frmSphonedir6
             cmdUp.Enabled = True
             ' Above the root, the trailing backslash is dropped for display. For example,
             ' "\Storage\" has length 9 and keeps 8 characters, giving "\Storage".
-            len_Renamed = Len(Left_Sphone)
-            lenSidx2 = len_Renamed - 1
-            txtSphonePath.Text = Strings.Left(Left_Sphone, CInt(lenSidx2))
-            frmDirectories.DefInstance.txtSPVpath5.Text = Strings.Left(Left_Sphone, CInt(lenSidx2))
+            parentLength = Len(parentPath) - 1
+            txtSphonePath.Text = Strings.Left(parentPath, CInt(parentLength))
+            frmDirectories.DefInstance.txtSPVpath5.Text = Strings.Left(parentPath, CInt(parentLength))
 
         End If
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub frmSphonedir6_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' Cancel is carried through unchanged, so closing always proceeds and the settings form is
-        ' enabled again.
-        Dim Cancel As Short = eventArgs.Cancel
+        ' The settings form is enabled again on every close.
         frmDirectories.DefInstance.Enabled = True
-        eventArgs.Cancel = Cancel
     End Sub
 
 
