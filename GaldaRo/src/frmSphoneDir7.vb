@@ -48,28 +48,16 @@ Public Class frmSphoneDir7
 			
 			Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 			
-			Dim strFilter As String
-			
-			
-			Dim strRtnPath As String
-			
-			Dim succeeded As Object
+			Dim fileCount As Object
 			Dim vaFileList As Object
 			Dim vaFlags As Object
 			Dim i As Integer
-			Dim mySphonePath As String
-			Dim mydispath As String
-			
-			mySphonePath = Replace(lstFiles.Text, "\\", "\")
-			
-			strFilter = "*.*"
-			mydispath = Replace(strFilter, "\\", "\")
 			lstFiles.Items.Clear()
 			
-			If TalleraCETPx1.GetFileList(strFilter, vaFileList, vaFlags, succeeded) Then
-				' succeeded holds the entry count returned by GetFileList, so the loop covers
+			If TalleraCETPx1.GetFileList("*.*", vaFileList, vaFlags, fileCount) Then
+				' fileCount holds the entry count returned by GetFileList, so the loop covers
 				' indexes 0 to count - 1.
-				For i = 0 To succeeded - 1
+				For i = 0 To fileCount - 1
 					'       It flagged as a folder.
 					If (vaFlags(i) = 0) Then
 						lstFiles.Items.Add(vaFileList(i))
@@ -107,7 +95,7 @@ Public Class frmSphoneDir7
 		
 		cmdUp.Enabled = True
 		
-		Dim testing As frmDLoadFromWeb
+		Dim webForm As frmDLoadFromWeb
 		Dim newSphonePath As String
 		
 		' The selection must be read before the list is cleared below, or its text is lost.
@@ -116,20 +104,20 @@ Public Class frmSphoneDir7
 		txtSphonePath.Text = Replace(newSphonePath, "\\", "\")
 		
 		Dim sphonePath As String
-		testing = frmDLoadFromWeb.TBox1.FindForm()
-		testing.txtBrowseDevice.Text = txtSphonePath.Text
+		webForm = frmDLoadFromWeb.TBox1.FindForm()
+		webForm.txtBrowseDevice.Text = txtSphonePath.Text
 		
 		sphonePath = Replace(txtSphonePath.Text, "\\", "\")
 		
 		lstFiles.Items.Clear()
 		
-		Dim succeeded As Object
+		Dim fileCount As Object
 		Dim vaFileList As Object
 		Dim vaFlags As Object
 		Dim i As Integer
 		' Paths are kept without a trailing backslash, so one is added before the wildcard.
-		If TalleraCETPx1.GetFileList(sphonePath & "\*.*", vaFileList, vaFlags, succeeded) Then
-			For i = 0 To succeeded - 1
+		If TalleraCETPx1.GetFileList(sphonePath & "\*.*", vaFileList, vaFlags, fileCount) Then
+			For i = 0 To fileCount - 1
 				'       It flagged as a folder.
 				If (vaFlags(i) = 0) Then
 					lstFiles.Items.Add(vaFileList(i))
@@ -140,50 +128,45 @@ Public Class frmSphoneDir7
 			lstFiles.Items.Add("Make sure device is properly connected.")
 		End If
 		FileClose(1)
-		Dim object1 As Object
-		object1 = txtSphonePath.Text
-		testing.txtBrowseDevice.Text = CStr(object1)
+		Dim savedPath As Object
+		webForm.txtBrowseDevice.Text = txtSphonePath.Text
 		
 		' WriteLine stores the path in quotes and Input reads it back without them.
 		FileOpen(1, VB6.GetPath() & "\WWWDevicePath.txt", OpenMode.Output)
-		WriteLine(1, testing.txtBrowseDevice.Text)
+		WriteLine(1, webForm.txtBrowseDevice.Text)
 		FileClose(1)
 		FileOpen(1, VB6.GetPath() & "\WWWDevicePath.txt", OpenMode.Input)
-		Input(1, object1)
+		Input(1, savedPath)
 		FileClose(1)
 		
-		testing.txtBrowseDevice.Text = CStr(object1)
+		webForm.txtBrowseDevice.Text = CStr(savedPath)
 		Me.Cursor = System.Windows.Forms.Cursors.Default
 	End Sub
 	
 	Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-		Dim succeeded As Object
+		Dim fileCount As Object
 		Dim vaFileList As Object
 		Dim vaFlags As Object
 		Dim i As Integer
-		Dim x As Object
-		Dim y As Object
-		Dim z As Object
-		Dim almostitem As Object
-		Dim Item As String
+		Dim parentLength As Object
+		Dim lastSlash As Object
+		Dim parentPath As String
 		
-		Dim txtstring As String
-		txtstring = Me.txtSphonePath.Text
-		' For "\Storage\Data" this is 9, so Item becomes "\Storage\", with the backslash kept for
-		' the "*.*" listing. With no backslash it is 0 and Item is empty.
-		almostitem = InStrRev(txtstring, "\")
-		Item = Microsoft.VisualBasic.Left(txtstring, almostitem)
-		txtSphonePath.Text = Item
+		Dim currentPath As String
+		currentPath = Me.txtSphonePath.Text
+		' For "\Storage\Data" this is 9, so parentPath becomes "\Storage\", with the backslash kept
+		' for the "*.*" listing. With no backslash it is 0 and parentPath is empty.
+		lastSlash = InStrRev(currentPath, "\")
+		parentPath = Microsoft.VisualBasic.Left(currentPath, lastSlash)
+		txtSphonePath.Text = parentPath
 		WebDload.Text = txtSphonePath.Text
 		lstFiles.Items.Clear()
 		Dim newsphonedir As String
-		newsphonedir = Item
+		newsphonedir = Replace(parentPath, "\\", "\")
 		
-		newsphonedir = Replace(Item, "\\", "\")
-		
-		If TalleraCETPx1.GetFileList(newsphonedir & "*.*", vaFileList, vaFlags, succeeded) Then
-			For i = 0 To succeeded - 1
+		If TalleraCETPx1.GetFileList(newsphonedir & "*.*", vaFileList, vaFlags, fileCount) Then
+			For i = 0 To fileCount - 1
 				'       It flagged as a folder.
 				If (vaFlags(i) = 0) Then
 					lstFiles.Items.Add(vaFileList(i))
@@ -200,28 +183,19 @@ Public Class frmSphoneDir7
 			cmdUp.Enabled = False
 		Else
 			cmdUp.Enabled = True
-			z = Item
-			' Split Item into appropriate segments
-			x = Len(z)
-			y = x - 1
+			parentLength = Len(parentPath) - 1
 			' Drops the trailing backslash, turning "\Storage\" into "\Storage" to match the form
 			' used on double-click.
-			txtSphonePath.Text = Microsoft.VisualBasic.Left(Item, y)
-			WebDload.txtBrowseDevice.Text = Microsoft.VisualBasic.Left(Item, y)
+			txtSphonePath.Text = Microsoft.VisualBasic.Left(parentPath, parentLength)
+			WebDload.txtBrowseDevice.Text = Microsoft.VisualBasic.Left(parentPath, parentLength)
 		End If
 		Me.Cursor = System.Windows.Forms.Cursors.Default
 	End Sub
 	
 	Private Sub frmsphonedir7_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-		' The Boolean passes through Short and back, so the existing Cancel value is kept
-		' unchanged.
-		Dim Cancel As Short = eventArgs.Cancel
-		
 		' The folder goes to the web form that opened this dialog (its box is TBox1).
 		frmDLoadFromWeb.TBox1.FindForm().Enabled = True
 		frmDLoadFromWeb.TBox1.Text = txtSphonePath.Text
-		
-		eventArgs.Cancel = Cancel
 	End Sub
 	
 End Class

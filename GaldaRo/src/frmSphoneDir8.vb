@@ -46,22 +46,17 @@ Public Class frmSphoneDir8
 	End Sub
 
 	Private Sub cmdBrowseSphone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBrowseSphone.Click
-		Dim errors, MyFileList, FileTypesStr, Str_Observer, t As String
 		Dim i As Integer
-		Dim fLastModTime, FileSizes, bIsDirectory As Object
-		Dim Mystuff, dwFileSizeLow As Object
+		Dim fileList, fileCount, typeList As Object
 		
 		Try
 			Me.Cursor = Cursors.WaitCursor
-			Str_Observer = Replace(lstFiles.Text, "\\", "\")
-			FileTypesStr = "*.*"
-			errors = Replace(FileTypesStr, "\\", "\")
 			lstFiles.Items.Clear()
-			If TalleraCETPx1.GetFileList(FileTypesStr, fLastModTime, bIsDirectory, FileSizes) Then
-				For i = 0 To FileSizes - 1
+			If TalleraCETPx1.GetFileList("*.*", fileList, typeList, fileCount) Then
+				For i = 0 To fileCount - 1
 					' Only entries whose flag in the third array is 0 are listed.
-					If bIsDirectory(i) = 0 Then
-						lstFiles.Items.Add(CStr(fLastModTime(i)), 0) ' the index will be automatically assigned when sorting
+					If typeList(i) = 0 Then
+						lstFiles.Items.Add(CStr(fileList(i)), 0) ' the index will be automatically assigned when sorting
                     End If
 				Next i
 			Else
@@ -89,34 +84,30 @@ Public Class frmSphoneDir8
     End Sub
 
     Private Sub lstFiles_doubleclick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstFiles.DoubleClick
-        Dim strfilex As String
-        Dim Str_Observer, errors, MyFileList, TypeDirectoryStr, TypeFileListStr, t As String
-        Dim fLastModTime, vIsDirectory, FileSizes As Object
-        Dim i, j As Integer
-        Dim Mystuff, dwFileSizeLow As Object
+        Dim selectedPath, folderPath As String
+        Dim fileList, fileCount As Object
+        Dim i As Integer
+        Dim typeList As Object
         Me.Cursor = Cursors.WaitCursor
         cmdUp.Enabled = True
         ' FocusedItem is Nothing when no item has focus, and then this line throws.
-        Str_Observer = Replace(lstFiles.FocusedItem.Text, "\\", "\")
-        strfilex = Str_Observer + "\"
+        selectedPath = Replace(lstFiles.FocusedItem.Text, "\\", "\")
 
 
-        txtSphonePath.Text = Replace(Str_Observer, "\\", "\")
+        txtSphonePath.Text = Replace(selectedPath, "\\", "\")
 
-        Dim formuse As New frmDLoadFromWeb
-        formuse.txtBrowseDevice.Text = txtSphonePath.Text
+        Dim webForm As New frmDLoadFromWeb
+        webForm.txtBrowseDevice.Text = txtSphonePath.Text
 
 
-        errors = txtSphonePath.Text
-        errors = Replace(errors, "\\", "\")
-        TypeFileListStr = errors
+        folderPath = Replace(txtSphonePath.Text, "\\", "\")
         lstFiles.Items.Clear()
-        If TalleraCETPx1.GetFileList(TypeFileListStr & "\*.*", fLastModTime, Mystuff, FileSizes) Then
+        If TalleraCETPx1.GetFileList(folderPath & "\*.*", fileList, typeList, fileCount) Then
 
 
-            For i = 0 To FileSizes - 1
-                If Mystuff(i) = 0 Then
-                    lstFiles.Items.Add(CStr(fLastModTime(i)), 0) ' the index will be automatically assigned when sorting
+            For i = 0 To fileCount - 1
+                If typeList(i) = 0 Then
+                    lstFiles.Items.Add(CStr(fileList(i)), 0) ' the index will be automatically assigned when sorting
                 End If
             Next i
         Else
@@ -125,28 +116,26 @@ Public Class frmSphoneDir8
         End If
         FileClose(1)
 
-        Dim myinfo As String
+        Dim savedPath As String
 
 
-        myinfo = txtSphonePath.Text
-
-        formuse.txtBrowseDevice.Text = myinfo
+        webForm.txtBrowseDevice.Text = txtSphonePath.Text
 
 
         ' OpenMode.Output truncates WWWINDDevicePath.txt, so it only ever holds the last opened path.
         ' WriteLine quotes the string and Input strips the quotes when reading it back.
         FileOpen(1, Compatibility.VB6.Support.GetPath + "\WWWINDDevicePath.txt", OpenMode.Output)
 
-        WriteLine(1, formuse.txtBrowseDevice.Text)
+        WriteLine(1, webForm.txtBrowseDevice.Text)
 
         FileClose(1)
 
         FileOpen(1, Compatibility.VB6.Support.GetPath + "\WWWINDDevicePath.txt", OpenMode.Input)
-        Input(1, myinfo)
+        Input(1, savedPath)
         FileClose(1)
 
 
-        formuse.txtBrowseDevice.Text = myinfo
+        webForm.txtBrowseDevice.Text = savedPath
 
         Me.Cursor = Cursors.Default
 
@@ -154,33 +143,32 @@ Public Class frmSphoneDir8
 
     Private Sub cmdUp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUp.Click
         Me.Cursor = Cursors.WaitCursor
-        Dim Str_Observer, errors, MyFileList, tempfilepath As String
-        Dim fLastModTime, vIsDirectory, FileSizes As Object
-        Dim i, t As Integer
-        Dim Mystuff As Object
-        tempfilepath = txtSphonePath.Text
+        Dim parentPath, folderPath, currentPath As String
+        Dim fileList, fileCount As Object
+        Dim i, lastSlash As Integer
+        Dim typeList As Object
+        currentPath = txtSphonePath.Text
 
-        ' Worked example: "\Storage\Data" gives t = 9, so Str_Observer is "\Storage\" with its
-        ' trailing backslash kept. With no backslash t is 0 and the result is "".
-        t = InStrRev(tempfilepath, "\")
-        Str_Observer = Microsoft.VisualBasic.Left(tempfilepath, t)
+        ' Worked example: "\Storage\Data" gives lastSlash = 9, so parentPath is "\Storage\" with its
+        ' trailing backslash kept. With no backslash lastSlash is 0 and the result is "".
+        lastSlash = InStrRev(currentPath, "\")
+        parentPath = Microsoft.VisualBasic.Left(currentPath, lastSlash)
 
         ' Each assignment to txtSphonePath.Text raises TextChanged, which copies the path to the
         ' owner form.
-        txtSphonePath.Text = Str_Observer
+        txtSphonePath.Text = parentPath
 
         WebDload.Text = txtSphonePath.Text
 
         lstFiles.Items.Clear()
         
-        errors = Str_Observer
-        errors = Replace(Str_Observer, "\\", "\")
-        ' Str_Observer already ends in "\", so only "*.*" is appended here. The double-click
+        folderPath = Replace(parentPath, "\\", "\")
+        ' parentPath already ends in "\", so only "*.*" is appended here. The double-click
         ' handler appends "\*.*" instead.
-        If TalleraCETPx1.GetFileList(errors & "*.*", fLastModTime, Mystuff, FileSizes) Then
-            For i = 0 To FileSizes - 1
-                If Mystuff(i) = 0 Then
-                    lstFiles.Items.Add(CStr(fLastModTime(i)), 0) ' the index will be automatically assigned when sorting
+        If TalleraCETPx1.GetFileList(folderPath & "*.*", fileList, typeList, fileCount) Then
+            For i = 0 To fileCount - 1
+                If typeList(i) = 0 Then
+                    lstFiles.Items.Add(CStr(fileList(i)), 0) ' the index will be automatically assigned when sorting
                 End If
             Next i
         Else
@@ -200,17 +188,14 @@ Public Class frmSphoneDir8
         Else
 
             cmdUp.Enabled = True
-            Dim tempstr As Object = Str_Observer
-
-            Dim leg As Object
-            Dim x As Object = Len(tempstr)
+            Dim parentLength As Object
             ' Drops the trailing backslash so the box holds "\Storage" rather than "\Storage\",
             ' the form the next Up click starts from.
-            leg = x - 1
-            txtSphonePath.Text = Microsoft.VisualBasic.Left(Str_Observer, leg)
+            parentLength = Len(parentPath) - 1
+            txtSphonePath.Text = Microsoft.VisualBasic.Left(parentPath, parentLength)
 
 
-            WebDload.txtBrowseDevice.Text = Microsoft.VisualBasic.Left(Str_Observer, leg)
+            WebDload.txtBrowseDevice.Text = Microsoft.VisualBasic.Left(parentPath, parentLength)
 
         End If
 
@@ -219,11 +204,8 @@ Public Class frmSphoneDir8
     End Sub
 
     Private Sub frmsphonedir8_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Cancel As Short = eventArgs.Cancel
         WebDload.Enabled = True
         WebDload.txtBrowseDevice.Text = txtSphonePath.Text
-        eventArgs.Cancel = Cancel
-
     End Sub
 
     Private Sub txtSphonePath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSphonePath.TextChanged
