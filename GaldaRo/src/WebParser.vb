@@ -14,7 +14,7 @@ Public Class WebParser
     ''' instance raised them.
     ''' </summary>
     Public Shared Event ParseStarted()
-    Public Shared Event ParseFinshed()
+    Public Shared Event ParseFinished()
     Private m_NumberFound As Integer 
     Private m_TextToParse As String 
     Private m_CurrentExpression As String
@@ -23,7 +23,7 @@ Public Class WebParser
     Private ClientThread As Thread
     Private m_ThreadName As String
     Public m_MyPath   As String 
-    Public m_UrlPath_ 
+    Public m_UrlName
 
     'Expressions
     Private Const HTMLEXP As String = "<[^>]*>"
@@ -99,7 +99,7 @@ Public Class WebParser
         m_CurrentExpression = LinksEXP
         m_NumberOfGroups = 2
         m_MyPath = FilePath
-        m_UrlPath_ = URLName
+        m_UrlName = URLName
         StartChangeLinksThread()
     End Sub
 
@@ -186,7 +186,7 @@ Public Class WebParser
             SearchMatch = SearchMatch.NextMatch
         End While
 
-        RaiseEvent ParseFinshed()
+        RaiseEvent ParseFinished()
 
         m_TextToParse = 1
     End Sub
@@ -224,7 +224,7 @@ Public Class WebParser
             SearchMatch = SearchMatch.NextMatch
         End While
 
-        RaiseEvent ParseFinshed()
+        RaiseEvent ParseFinished()
 
         m_TextToParse = 1
     End Sub
@@ -234,15 +234,15 @@ Public Class WebParser
         Dim strContents As String = ReadFile.ReadToEnd
         ReadFile.Close()
         Dim sNewStringBuildFromURL As String = MakeSafeFilename(strStringToFind)
-        Dim Ret_VALUE  As String = sNewStringBuildFromURL.Replace(strStringToFind, sNewStringBuildFromURL)
-        If InStr(Ret_VALUE , m_UrlPath_) <= 0 Then
-            If Ret_VALUE  <> "" Then
+        Dim safeName As String = sNewStringBuildFromURL.Replace(strStringToFind, sNewStringBuildFromURL)
+        If InStr(safeName, m_UrlName) <= 0 Then
+            If safeName <> "" Then
                 ' Only an href whose whole target is this link changes, not other text or a
                 ' longer target that holds it.
-                strContents = HrefTo(strStringToFind).Replace(strContents, "${1}" & (m_UrlPath_ & Ret_VALUE  & ".htm").Replace("$", "$$"))
+                strContents = HrefTo(strStringToFind).Replace(strContents, "${1}" & (m_UrlName & safeName & ".htm").Replace("$", "$$"))
             End If
         Else
-            strContents = HrefTo(strStringToFind).Replace(strContents, "${1}" & (Ret_VALUE  + ".htm").Replace("$", "$$"))
+            strContents = HrefTo(strStringToFind).Replace(strContents, "${1}" & (safeName + ".htm").Replace("$", "$$"))
         End If
 
         ' Write file
@@ -262,8 +262,7 @@ Public Class WebParser
     Private Function MakeSafeFilename(ByVal strAny As String) As String
         strAny = Regex.Replace(strAny, "^http://", "", RegexOptions.IgnoreCase)
         strAny = Regex.Replace(strAny, "/$", "")
-        Dim Ret_VALUE  As String = Regex.Replace(strAny, "[\/\\\:\*\?\""\<\>\|]", "_")
-        Return Ret_VALUE 
+        Return Regex.Replace(strAny, "[\/\\\:\*\?\""\<\>\|]", "_")
     End Function
 
 End Class

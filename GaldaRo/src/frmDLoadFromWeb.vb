@@ -75,7 +75,7 @@ Public Class frmDLoadFromWeb
 
     End Function
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDLoadFromWeb_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'read in last path
         Dim FilePath As String = Application.StartupPath & "\WWWPCPath.txt"
